@@ -135,6 +135,22 @@ Partial Public Class GraphLainArrSet
         End If
     End Sub
 
+    Private Sub btAxXTickColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAxXTickColor.Click
+        Dim ColorDlg As New ColorDialog
+        ColorDlg.Color = btAxXTickColor.BackColor
+        If ColorDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            btAxXTickColor.BackColor = ColorDlg.Color
+        End If
+    End Sub
+
+    Private Sub btAxYTickColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAxYTickColor.Click
+        Dim ColorDlg As New ColorDialog
+        ColorDlg.Color = btAxYTickColor.BackColor
+        If ColorDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            btAxYTickColor.BackColor = ColorDlg.Color
+        End If
+    End Sub
+
     ''' <summary>
     ''' The BackColorChanged handler copies this colour into GPC.
     ''' </summary>

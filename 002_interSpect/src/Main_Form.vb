@@ -67,21 +67,7 @@ Public Class Main_Form
         DGV_Spect.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
         DGV_h.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
 
-        ' Only the file group starts enabled; GetAccess unlocks later steps as each one completes.
-        gb1.Enabled = True : gb2.Enabled = False : gb3.Enabled = False
-        btField.Enabled = False
-        btCalcSpect.Enabled = False
-        btCalcH.Enabled = False
-        btSave.Enabled = False
-        btClear.Enabled = False
-
-        mnCalcField.Enabled = False
-        mnCalcSpect.Enabled = False
-        mnCalcH.Enabled = False
-        mnFileSave.Enabled = False
-
-        ' The interpolation grid stays hidden until an interpolated series exists.
-        DGV_inter.Hide()
+        StartAccess()
 
         ' Menu items reuse the button handlers, so those handlers see the menu item as sender.
         AddHandler mnFileSave.Click, AddressOf btSave_Click
@@ -695,6 +681,26 @@ Public Class Main_Form
 
 #Region "Очистка"
 
+    ' Описываем сброс окна к начальному состоянию; поля настроек остаются как есть
+    Private Sub btClear_Click(sender As System.Object, e As System.EventArgs) Handles btClear.Click
+        For Each dgv As DataGridView In {DGV_in, DGV_inter, DGV_Spect, DGV_h}
+            dgv.DataSource = Nothing                    ' Отвязываем загруженную таблицу
+            dgv.DataMember = ""
+            dgv.Columns.Clear()                         ' Очищаем столбцы вместе со строками
+        Next
+        For Each gr As GraphClass.diagram.GraphLineArr2 In {CGr1, CGr2, CGr3}
+            If gr IsNot Nothing Then gr.Clear()         ' Очищаем графики
+        Next
+        CGr1 = Nothing : CGr2 = Nothing : CGr3 = Nothing
+        For Each cb As ComboBox In {cbTable, cbField, cbCoordX}
+            cb.Items.Clear() : cb.Text = ""
+        Next
+        CalcStatus = New Boolean() {False, False, False}
+        TabControl1.SelectedIndex = 0
+        StartAccess()
+        tbCmd.Text = "Введите данные по профилю."
+    End Sub
+
     ' Описываем изменение количество точек
     Private Sub tbXStep_TextChanged(sender As Object, e As System.EventArgs) Handles tbPointCount.TextChanged, tbXStep.TextChanged
         Try
@@ -723,7 +729,52 @@ Public Class Main_Form
 
 #End Region
 
+#Region "Графики"
+
+    ' Описываем построение графика поля: исходные данные и интерполяция
+    Private Sub GraphInData()
+        CGr1 = New GraphClass.diagram.GraphLineArr2(PicBox1, ResFX, ResFY, "Поле по профилю", "X, км", "Поле")
+        CGr1.Draw()
+    End Sub
+
+    ' Описываем построение графика спектра
+    Private Sub GraphSpect()
+        CGr2 = New GraphClass.diagram.GraphLine(PicBox2, Ngarm, spA, "Спектр", "Гармоника", "Ln|R|")
+        CGr2.Draw()
+    End Sub
+
+    ' Описываем построение графика глубины: спектр с прямой МНК или глубина в окне
+    Private Sub GraphH()
+        If rbtHType1.Checked Then
+            CGr3 = New GraphClass.diagram.GraphLineArr2(PicBox3, ResHX, ResHY, "Глубина верхней кромки", "Гармоника", "Ln|R|")
+        Else
+            CGr3 = New GraphClass.diagram.GraphLineArr2(PicBox3, ResHX, ResHY, "Глубина верхней кромки в окне", "№ п/п", "Глубина, м")
+        End If
+        CGr3.Draw()
+    End Sub
+
+#End Region
+
 #Region "Открытие доступа к кнопкам"
+
+    ' Описываем начальный доступ к кнопкам, как при открытии окна
+    Private Sub StartAccess()
+        ' Only the file group starts enabled; GetAccess unlocks later steps as each one completes.
+        gb1.Enabled = True : gb2.Enabled = False : gb3.Enabled = False
+        btField.Enabled = False
+        btCalcSpect.Enabled = False
+        btCalcH.Enabled = False
+        btSave.Enabled = False
+        btClear.Enabled = False
+
+        mnCalcField.Enabled = False
+        mnCalcSpect.Enabled = False
+        mnCalcH.Enabled = False
+        mnFileSave.Enabled = False
+
+        ' The interpolation grid stays hidden until an interpolated series exists.
+        DGV_inter.Hide()
+    End Sub
 
     ' При открытии фалов открываем доступ ко всем формам
     Public Sub GetAccess(ByVal sender As Object, ByVal e As System.EventArgs)
