@@ -3,19 +3,20 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Drives the program's windows as a user would: answers modal dialogs, fills the input grid as the
-''' text loader does, and reads the colours of a drawn plot.
+''' Drives the program's windows as a user would: answers modal dialogs, opens files, and reads the
+''' colours of a drawn plot.
 ''' </summary>
 Module Ui
 
     ''' <summary>
-    ''' Runs Act on the dialog of type T once a modal loop shows it.
+    ''' Runs Act on the dialog of type T (with this title, where one is given) once a modal loop
+    ''' shows it.
     ''' </summary>
-    Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T))
+    Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T), Optional ByVal Title As String = Nothing)
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub(s, e)
                                 For Each f As Form In Application.OpenForms
-                                    If TypeOf f Is T AndAlso f.Visible Then
+                                    If TypeOf f Is T AndAlso f.Visible AndAlso (Title Is Nothing OrElse f.Text = Title) Then
                                         tm.Stop()
                                         Act(CType(f, T))
                                         Exit For
@@ -26,26 +27,31 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' A shown main window with a profile in DGV_in as the text loader leaves it: X in column 0,
-    ''' the field (100·5 / (x² + 25)) in column 1, X from -32 to 31.
+    ''' Opens a file through the main window's "open" button and its file dialog.
+    ''' </summary>
+    Sub OpenFile(ByVal f As Main_Form, ByVal File As String)
+        WhenShown(Of Form)(Sub(d)
+                               d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = File
+                               d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                           End Sub, "Open")
+        f.btOpenFile.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' A shown main window with a profile loaded from a text file of two columns, x from -32 to
+    ''' 31 and the field 100·5 / (x² + 25), and chosen as X and field.
     ''' </summary>
     Function LoadedForm() As Main_Form
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "interSpect-profile.txt")
+        IO.File.WriteAllLines(file, {"x field"}.Concat(Enumerable.Range(-32, 64).Select(Function(x) x & " " & CStr(500 / (x * x + 25)))))
         Dim f As New Main_Form
         f.Show()
-        f.DGV_in.Columns.Add("", "x")
-        f.DGV_in.Columns.Add("", "field")
-        For i = 0 To 63
-            Dim x As Double = i - 32
-            f.DGV_in.Rows.Add(CStr(x), CStr(500 / (x * x + 25)))
-        Next
-        For Each cb In {f.cbField, f.cbCoordX}
-            cb.Items.AddRange({"x", "field"})
-        Next
+        WhenShown(Of dialOpenTxt)(Sub(d) d.Button1.PerformClick())
+        OpenFile(f, file)
         f.cbCoordX.SelectedIndex = 0
         f.cbField.SelectedIndex = 1
         f.rbtXType1.Checked = True
         f.rbtInterFalse.Checked = True
-        f.GetAccess(f.btOpenFile, EventArgs.Empty)
         Return f
     End Function
 
