@@ -28,10 +28,16 @@ Public Class PlotTests
 
             WhenShown(Of GraphLainArrSet)(Sub(d)
                                               d.btBackColor.BackColor = Color.Cyan
+                                              d.CheckedListBox1.SelectedIndex = 1
+                                              d.btGraphColor.BackColor = Color.Cyan
                                               d.btCancel.PerformClick()
                                           End Sub)
             DoubleClick(f.PicBox1)
+            ' Redrawn on resize, the plot still has its old settings.
+            f.Width += 20
             Assert.Equal(Color.Yellow.ToArgb(), CType(f.PicBox1.Image, Bitmap).GetPixel(1, 1).ToArgb())
+            Assert.True(CountColor(f.PicBox1, Color.Lime) > 0)
+            Assert.Equal(0, CountColor(f.PicBox1, Color.Cyan))
         End Using
     End Sub
 
