@@ -87,6 +87,26 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub SaveWritesTheVisibleTabsTable()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "interSpect-spectrum.txt")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Using f As Main_Form = LoadedForm()
+            f.btField.PerformClick()
+            f.btCalcSpect.PerformClick()
+            WhenShown(Of dialSaveTxt)(Sub(d)
+                                          ChooseFile(file, "Save As", "Save")
+                                          d.rbtTab.Checked = True
+                                          d.chkbColHead.Checked = True
+                                          d.Button1.PerformClick()
+                                      End Sub)
+            f.btSave.PerformClick()
+        End Using
+        Dim lines() As String = IO.File.ReadAllLines(file)
+        Assert.Equal(String.Join(vbTab, {"Гармоника", "T", "F", "ω", "Ln|R|"}), lines(0))
+        Assert.Equal({"1", "64"}, lines(1).Split(CChar(vbTab)).Take(2))
+    End Sub
+
+    <Fact>
     Public Sub ResetAfterFullRunReturnsWindowToStart()
         Using f As Main_Form = CalculatedForm()
             f.btClear.PerformClick()

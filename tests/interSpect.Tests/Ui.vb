@@ -27,13 +27,20 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' Answers the next file dialog with this title by typing File and pressing Button.
+    ''' </summary>
+    Sub ChooseFile(ByVal File As String, Optional ByVal Title As String = "Open", Optional ByVal Button As String = "Open")
+        WhenShown(Of Form)(Sub(d)
+                               d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = File
+                               d.Controls.OfType(Of Button).First(Function(b) b.Text = Button).PerformClick()
+                           End Sub, Title)
+    End Sub
+
+    ''' <summary>
     ''' Opens a file through the main window's "open" button and its file dialog.
     ''' </summary>
     Sub OpenFile(ByVal f As Main_Form, ByVal File As String)
-        WhenShown(Of Form)(Sub(d)
-                               d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = File
-                               d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                           End Sub, "Open")
+        ChooseFile(File)
         f.btOpenFile.PerformClick()
     End Sub
 
