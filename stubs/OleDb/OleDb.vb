@@ -13,7 +13,6 @@ Namespace Global.System.Data.OleDb
     ''' A connection: Data Source, Provider and Extended Properties of the connection string.
     ''' </summary>
     Public Class OleDbConnection
-        Implements IDisposable
 
         Public Property ConnectionString As String = ""
 
@@ -22,9 +21,6 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Sub Close()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
 
         Private Function Part(ByVal Key As String) As String
@@ -156,7 +152,6 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            Connection.Dispose()
         End Sub
     End Class
 
