@@ -199,6 +199,11 @@ Public Class Main_Form
                     ' End stops the whole application at once, not just this handler, when the
                     ' dBASE load reports failure; the outer Catch is never reached.
                     If Not GrdDBF.GetConection(DGV_in, "\", "\") Then End           ' Открываем dbf
+                    cbField.Items.Clear() : cbCoordX.Items.Clear()                  ' Очищаем списки полей и координат
+                    For ii = 0 To DGV_in.ColumnCount - 1                            ' Проходим по всем столбцам
+                        cbField.Items.Add(DGV_in.Columns(ii).HeaderText) : cbCoordX.Items.Add(DGV_in.Columns(ii).HeaderText) ' Записываем названия в списки
+                    Next
+                    cbField.SelectedIndex = 0                                       ' Делаем выбранным поле GRID_CODE
                     GetAccess(sender, e)                                            ' Открываем доступ
                     GC.Collect()                                                    ' Делаем сбор мусора, чтобы очистить память
                 End If
@@ -211,6 +216,7 @@ Public Class Main_Form
                         Dim rh As Boolean = dopftx.chkbRowHead.Checked              ' Узнаем нужно ли автоимя строкам
 
                         ' Заполняем ДГВ
+                        DGV_in.DataSource = Nothing : DGV_in.Columns.Clear()        ' Отвязываем и очищаем ДГВ
                         Using GRDr As New FileIO.TextFieldParser(NFile)             ' Объявляем переменную чтения данных
                             With GRDr
                                 .TextFieldType = FileIO.FieldType.Delimited         ' Задаем метод загрузки с указанием разделителя
@@ -471,6 +477,7 @@ Public Class Main_Form
                 ' ReDim Preserve keeps series 0 and adds slot 1.
                 ReDim Preserve ResFX(1), ResFY(1)                       ' Увеличиваем размерность результирующего масива
                 ResFX(1) = xi : ResFY(1) = fi                        ' Задаем значения в результирующий массив
+                DGV_inter.Columns.Clear()                                   ' Очищаем таблицу
                 DataProcess.DGVWrite(xi, DGV_inter, 0)
                 DataProcess.DGVWrite(fi, DGV_inter, 1)
                 DGV_inter.Columns(0).HeaderText = "X_i"
@@ -535,6 +542,7 @@ Public Class Main_Form
             ResHY(1) = abc                                               ' Задаем значение Y
             ar = Rf.Split(CChar(";"))                                    ' Задаем массив в ярлыке
             GraphH()                                                     ' Запускаем метод прорисовки
+            DGV_h.Columns.Clear()                                        ' Очищаем таблицу
             DataProcess.DGVWrite(ar, DGV_h, 0)                           ' Задаем значения в таблицу
             DGV_h.Columns(0).HeaderText = "Результаты"                   ' Задаем заголовок таблицы
             TabControl1.SelectedIndex = 2                                ' Меняем вкладку

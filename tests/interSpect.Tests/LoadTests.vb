@@ -65,7 +65,12 @@ Public Class LoadTests
             OpenFile(f, DataFile("grid.dbf"))
             Assert.Equal("GRID_CODE", f.DGV_in.Columns.Cast(Of DataGridViewColumn).Single().HeaderText)
             Assert.Equal({10.0, 12.5, 15, 13, 11, 9.5, 8, 7.5}, DataProcess.DGVRead(f.DGV_in, 0))
-            Assert.True(f.btField.Enabled)
+            f.rbtXType2.Checked = True
+            f.tbPointCount.Text = "8"
+            f.rbtInterFalse.Checked = True
+            f.btField.PerformClick()
+            Assert.True(CountColor(f.PicBox1, Color.Blue) > 0)
+            Assert.True(f.btCalcSpect.Enabled)
         End Using
     End Sub
 

@@ -40,6 +40,15 @@ Public Class MainFormTests
             Assert.True(CountColor(f.PicBox1, Color.Blue) > 0, "raw series")
             Assert.True(CountColor(f.PicBox1, Color.Red) > 0, "interpolated series")
             Assert.True(f.btCalcSpect.Enabled)
+
+            ' A second run with a coarser step leaves only its own 43 points.
+            WhenShown(Of dialInterpolate)(Sub(d)
+                                              d.tbStep.Text = CStr(1.5)
+                                              d.Button1.PerformClick()
+                                          End Sub)
+            f.btField.PerformClick()
+            Assert.Equal(31.0, CDbl(f.DGV_inter.Rows(42).Cells(0).Value))
+            Assert.True(f.DGV_inter.Rows(43).IsNewRow)
         End Using
     End Sub
 
@@ -83,6 +92,29 @@ Public Class MainFormTests
             Assert.Equal(22.0, CDbl(f.DGV_h.Rows(22).Cells(0).Value))
             Assert.Null(f.DGV_h.Rows(23).Cells(0).Value)
             Assert.True(CountColor(f.PicBox3, Color.Blue) > 0)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RepeatedStepsWithoutResetKeepOnlyTheNewResults()
+        Using f As New Main_Form
+            f.Show()
+            OpenFile(f, Path.Combine(Application.StartupPath, "data", "profile.xlsx"))
+            f.btTable.PerformClick()
+            LoadedForm(f)
+            Assert.Equal({"x", "field"}, f.DGV_in.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+            Assert.Equal(-32.0, CDbl(f.DGV_in.Rows(0).Cells(0).Value))
+            f.btField.PerformClick()
+            f.btCalcSpect.PerformClick()
+            f.rbtHType2.Checked = True
+            f.tbHarm1.Text = "10"
+            f.btCalcH.PerformClick()
+            f.rbtHType1.Checked = True
+            f.tbHarm1.Text = "1"
+            f.btCalcH.PerformClick()
+            Assert.Equal("Результаты", f.DGV_h.Columns.Cast(Of DataGridViewColumn).Single().HeaderText)
+            Assert.Equal("от 1 гарм. до 5 гарм.", CStr(f.DGV_h.Rows(4).Cells(0).Value))
+            Assert.True(f.DGV_h.Rows(5).IsNewRow)
         End Using
     End Sub
 

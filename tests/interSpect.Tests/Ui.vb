@@ -46,12 +46,12 @@ Module Ui
 
     ''' <summary>
     ''' A shown main window with a profile loaded from a text file of two columns, x from -32 to
-    ''' 31 and the field 100·5 / (x² + 25), and chosen as X and field.
+    ''' 31 and the field 100·5 / (x² + 25), and chosen as X and field; a new one unless f is given.
     ''' </summary>
-    Function LoadedForm() As Main_Form
+    Function LoadedForm(Optional ByVal f As Main_Form = Nothing) As Main_Form
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "interSpect-profile.txt")
         IO.File.WriteAllLines(file, {"x field"}.Concat(Enumerable.Range(-32, 64).Select(Function(x) x & " " & CStr(500 / (x * x + 25)))))
-        Dim f As New Main_Form
+        If f Is Nothing Then f = New Main_Form
         f.Show()
         WhenShown(Of dialOpenTxt)(Sub(d) d.Button1.PerformClick())
         OpenFile(f, file)
