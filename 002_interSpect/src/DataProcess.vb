@@ -1326,6 +1326,7 @@ Module DataProcess
             Dim Adapter As New System.Data.OleDb.OleDbDataAdapter(ConSQL, ConString)
             ' If Fill throws, the grid keeps its previous data source.
             Adapter.Fill(DS, "DataTable")
+            Grid.DataSource = Nothing : Grid.Columns.Clear()
             ' The grid binds to the DataSet, and DataMember selects the table. The name must match
             ' the one given to Fill.
             Grid.DataSource = DS

@@ -12,9 +12,8 @@ Public Class LoadTests
     <Theory>
     <InlineData("profile.xlsx")>
     <InlineData("profile.xls")>
-    Public Sub ExcelSheetListsLoadsWithHeaderRowAndRunsTheField(ByVal Name As String)
-        Using f As New Main_Form
-            f.Show()
+    Public Sub ExcelSheetAfterATextFileLoadsOnlyItsColumnsAndRunsTheField(ByVal Name As String)
+        Using f As Main_Form = LoadedForm()
             OpenFile(f, DataFile(Name))
             Assert.Equal({"profile$"}, f.cbTable.Items.Cast(Of String))
             f.btTable.PerformClick()
@@ -59,9 +58,8 @@ Public Class LoadTests
     End Sub
 
     <Fact>
-    Public Sub DBaseLoadsTheGridCodeColumn()
-        Using f As New Main_Form
-            f.Show()
+    Public Sub DBaseAfterATextFileLoadsOnlyTheGridCodeColumn()
+        Using f As Main_Form = LoadedForm()
             OpenFile(f, DataFile("grid.dbf"))
             Assert.Equal("GRID_CODE", f.DGV_in.Columns.Cast(Of DataGridViewColumn).Single().HeaderText)
             Assert.Equal({10.0, 12.5, 15, 13, 11, 9.5, 8, 7.5}, DataProcess.DGVRead(f.DGV_in, 0))
