@@ -115,10 +115,10 @@ Partial Public Class GraphLainArrSet
     End Sub
 
     Private Sub vsbLineWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxXLineWeight.Scroll
-        ' The floor of 1 is checked on the text as it stands, before this scroll's step. A value
-        ' below it is reset to 1 and the step is dropped. CType throws InvalidCastException if the
-        ' text is not a whole number.
-        If (CType(tbAxXWeight.Text, Integer) < 1) Then
+        ' The floor of 1 is checked on the text as it stands, before this scroll's step. Text that
+        ' is not a number, or a value below 1, is reset to 1 and the step is dropped; a step down
+        ' stops at 1.
+        If Not IsNumeric(tbAxXWeight.Text) OrElse (CType(tbAxXWeight.Text, Integer) < 1) Then
             Windows.Forms.MessageBox.Show("Толщина линии не может быть меньше 1", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxXWeight.Text = "1"
             Exit Sub
@@ -127,7 +127,7 @@ Partial Public Class GraphLainArrSet
         ' and SmallIncrement subtracts 1. The up arrow therefore raises the weight, for example
         ' from 3 to 4. Large steps and thumb drags leave the text unchanged.
         If (e.Type = ScrollEventType.SmallDecrement) Then tbAxXWeight.Text = CType(tbAxXWeight.Text, Integer) + 1
-        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxXWeight.Text = CType(tbAxXWeight.Text, Integer) - 1
+        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxXWeight.Text = Math.Max(CType(tbAxXWeight.Text, Integer) - 1, 1)
     End Sub
 
     Private Sub chkbAxXAutoScale_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkbAxXAutoScale.CheckedChanged
@@ -200,14 +200,14 @@ Partial Public Class GraphLainArrSet
 
     Private Sub VScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxYLineWeight.Scroll
         ' This follows the same rule as the X axis weight. The floor of 1 is checked before the
-        ' step, and the up arrow adds 1.
-        If (CType(tbAxYWeight.Text, Integer) < 1) Then
+        ' step and kept by it, and the up arrow adds 1.
+        If Not IsNumeric(tbAxYWeight.Text) OrElse (CType(tbAxYWeight.Text, Integer) < 1) Then
             Windows.Forms.MessageBox.Show("Толщина линии не может быть меньше 1", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxYWeight.Text = "1"
             Exit Sub
         End If
         If (e.Type = ScrollEventType.SmallDecrement) Then tbAxYWeight.Text = CType(tbAxYWeight.Text, Integer) + 1
-        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxYWeight.Text = CType(tbAxYWeight.Text, Integer) - 1
+        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxYWeight.Text = Math.Max(CType(tbAxYWeight.Text, Integer) - 1, 1)
     End Sub
 
 
@@ -221,46 +221,46 @@ Partial Public Class GraphLainArrSet
 
     Private Sub vsbAxXTickWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxXTickWeight.Scroll
         ' Tick weight has the same floor of 1 and the same inverted arrow direction.
-        If (CType(tbAxXTickWeight.Text, Integer) < 1) Then
+        If Not IsNumeric(tbAxXTickWeight.Text) OrElse (CType(tbAxXTickWeight.Text, Integer) < 1) Then
             Windows.Forms.MessageBox.Show("Толщина линии не может быть меньше 1", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxXTickWeight.Text = "1"
             Exit Sub
         End If
         If (e.Type = ScrollEventType.SmallDecrement) Then tbAxXTickWeight.Text = CType(tbAxXTickWeight.Text, Integer) + 1
-        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxXTickWeight.Text = CType(tbAxXTickWeight.Text, Integer) - 1
+        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxXTickWeight.Text = Math.Max(CType(tbAxXTickWeight.Text, Integer) - 1, 1)
     End Sub
 
     Private Sub vsbAxYTickWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxYTickWeight.Scroll
-        If (CType(tbAxYTickWeight.Text, Integer) < 1) Then
+        If Not IsNumeric(tbAxYTickWeight.Text) OrElse (CType(tbAxYTickWeight.Text, Integer) < 1) Then
             Windows.Forms.MessageBox.Show("Толщина линии не может быть меньше 1", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxYTickWeight.Text = "1"
             Exit Sub
         End If
         If (e.Type = ScrollEventType.SmallDecrement) Then tbAxYTickWeight.Text = CType(tbAxYTickWeight.Text, Integer) + 1
-        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxYTickWeight.Text = CType(tbAxYTickWeight.Text, Integer) - 1
+        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxYTickWeight.Text = Math.Max(CType(tbAxYTickWeight.Text, Integer) - 1, 1)
     End Sub
 
     Private Sub vsbAxXTickLenght_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxXTickLenght.Scroll
         ' Tick length uses a floor of 2 rather than 1. A smaller value is reset to 2 and this
-        ' scroll's step is dropped.
-        If (CType(tbAxXTickLenght.Text, Integer) < 2) Then
+        ' scroll's step is dropped; a step down stops at 2.
+        If Not IsNumeric(tbAxXTickLenght.Text) OrElse (CType(tbAxXTickLenght.Text, Integer) < 2) Then
             Windows.Forms.MessageBox.Show("Толщина линии не может быть меньше 2", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxXTickLenght.Text = "2"
             Exit Sub
         End If
         If (e.Type = ScrollEventType.SmallDecrement) Then tbAxXTickLenght.Text = CType(tbAxXTickLenght.Text, Integer) + 1
-        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxXTickLenght.Text = CType(tbAxXTickLenght.Text, Integer) - 1
+        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxXTickLenght.Text = Math.Max(CType(tbAxXTickLenght.Text, Integer) - 1, 2)
     End Sub
 
     Private Sub vsbAxYTickLenght_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxYTickLenght.Scroll
         ' The Y tick length has the same floor of 2 as the X tick length.
-        If (CType(tbAxYTickLenght.Text, Integer) < 2) Then
+        If Not IsNumeric(tbAxYTickLenght.Text) OrElse (CType(tbAxYTickLenght.Text, Integer) < 2) Then
             Windows.Forms.MessageBox.Show("Толщина линии не может быть меньше 2", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxYTickLenght.Text = "2"
             Exit Sub
         End If
         If (e.Type = ScrollEventType.SmallDecrement) Then tbAxYTickLenght.Text = CType(tbAxYTickLenght.Text, Integer) + 1
-        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxYTickLenght.Text = CType(tbAxYTickLenght.Text, Integer) - 1
+        If (e.Type = ScrollEventType.SmallIncrement) Then tbAxYTickLenght.Text = Math.Max(CType(tbAxYTickLenght.Text, Integer) - 1, 2)
     End Sub
 
 End Class

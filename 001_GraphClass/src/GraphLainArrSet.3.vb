@@ -6,31 +6,29 @@ Partial Public Class GraphLainArrSet
     'линейный или точечный график
 
     ''' <summary>
-    ''' SmallDecrement (the up arrow) raises the width and SmallIncrement lowers it. The minimum
-    ''' check runs before the step, so from 1 a lower step gives 0, and the next scroll event warns
-    ''' and resets to 1. Text must convert with CInt.
+    ''' SmallDecrement (the up arrow) raises the width and SmallIncrement lowers it, down to 1 at
+    ''' the least. Text that is not a number, or below 1, is warned about and reset to 1.
     ''' </summary>
     Private Sub vsbGraphLineWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbGraphLineWeight.Scroll
-        If (CInt(tbGraphWeight.Text) < 1) Then
+        If Not IsNumeric(tbGraphWeight.Text) OrElse (CInt(tbGraphWeight.Text) < 1) Then
             MessageBox.Show("Толщина линии не может быть меньше 1", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbGraphWeight.Text = "1"
         Else
             If e.Type = ScrollEventType.SmallDecrement Then tbGraphWeight.Text = CInt(tbGraphWeight.Text) + 1
-            If e.Type = ScrollEventType.SmallIncrement Then tbGraphWeight.Text = CInt(tbGraphWeight.Text) - 1
+            If e.Type = ScrollEventType.SmallIncrement Then tbGraphWeight.Text = Math.Max(CInt(tbGraphWeight.Text) - 1, 1)
         End If
     End Sub
 
     ''' <summary>
-    ''' Same inverted arrows as the line width, with a floor of 4: from 4 a lower step gives 3, and
-    ''' the next scroll resets it to 4.
+    ''' Same inverted arrows as the line width, with a floor of 4: from 4 a lower step stays at 4.
     ''' </summary>
     Private Sub vsbGraphPointWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbGraphPointWeight.Scroll
-        If (CInt(tbPointWeight.Text) < 4) Then
+        If Not IsNumeric(tbPointWeight.Text) OrElse (CInt(tbPointWeight.Text) < 4) Then
             MessageBox.Show("Размер точки не может быть меньше 4", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbPointWeight.Text = "4"
         Else
             If e.Type = ScrollEventType.SmallDecrement Then tbPointWeight.Text = CInt(tbPointWeight.Text) + 1
-            If e.Type = ScrollEventType.SmallIncrement Then tbPointWeight.Text = CInt(tbPointWeight.Text) - 1
+            If e.Type = ScrollEventType.SmallIncrement Then tbPointWeight.Text = Math.Max(CInt(tbPointWeight.Text) - 1, 4)
         End If
     End Sub
 
@@ -97,22 +95,22 @@ Partial Public Class GraphLainArrSet
     ''' The grid width uses the same arrows and floor of 1 as the series line width.
     ''' </summary>
     Private Sub vsbAxXGridLineWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxXGridLineWeight.Scroll
-        If (CInt(tbAxXGridLineWeight.Text) < 1) Then
+        If Not IsNumeric(tbAxXGridLineWeight.Text) OrElse (CInt(tbAxXGridLineWeight.Text) < 1) Then
             MessageBox.Show("Толщина линии не может быть меньше 1", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxXGridLineWeight.Text = "1"
         Else
             If e.Type = ScrollEventType.SmallDecrement Then tbAxXGridLineWeight.Text = CInt(tbAxXGridLineWeight.Text) + 1
-            If e.Type = ScrollEventType.SmallIncrement Then tbAxXGridLineWeight.Text = CInt(tbAxXGridLineWeight.Text) - 1
+            If e.Type = ScrollEventType.SmallIncrement Then tbAxXGridLineWeight.Text = Math.Max(CInt(tbAxXGridLineWeight.Text) - 1, 1)
         End If
     End Sub
 
     Private Sub vsbAxYGridLineWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxYGridLineWeight.Scroll
-        If (CInt(tbAxYGridLineWeight.Text) < 1) Then
+        If Not IsNumeric(tbAxYGridLineWeight.Text) OrElse (CInt(tbAxYGridLineWeight.Text) < 1) Then
             MessageBox.Show("Толщина линии не может быть меньше 1", "ВНИМАНИЕ", MessageBoxButtons.OK)
             tbAxYGridLineWeight.Text = "1"
         Else
             If e.Type = ScrollEventType.SmallDecrement Then tbAxYGridLineWeight.Text = CInt(tbAxYGridLineWeight.Text) + 1
-            If e.Type = ScrollEventType.SmallIncrement Then tbAxYGridLineWeight.Text = CInt(tbAxYGridLineWeight.Text) - 1
+            If e.Type = ScrollEventType.SmallIncrement Then tbAxYGridLineWeight.Text = Math.Max(CInt(tbAxYGridLineWeight.Text) - 1, 1)
         End If
     End Sub
 

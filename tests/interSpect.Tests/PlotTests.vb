@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports GraphClass
 Imports GraphClass.diagram
 
@@ -38,6 +39,18 @@ Public Class PlotTests
             Assert.Equal(Color.Yellow.ToArgb(), CType(f.PicBox1.Image, Bitmap).GetPixel(1, 1).ToArgb())
             Assert.True(CountColor(f.PicBox1, Color.Lime) > 0)
             Assert.Equal(0, CountColor(f.PicBox1, Color.Cyan))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WeightThatIsNoNumberIsResetToOneOnScroll()
+        Using d As New GraphLainArrSet
+            For Each w In {(d.tbGraphWeight, d.vsbGraphLineWeight), (d.tbAxXWeight, d.vsbAxXLineWeight)}
+                w.Item1.Text = ""
+                WhenShown(Of Form)(Sub(m) m.Close(), "ВНИМАНИЕ")
+                GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(w.Item2, {New ScrollEventArgs(ScrollEventType.SmallIncrement, 0)})
+                Assert.Equal("1", w.Item1.Text)
+            Next
         End Using
     End Sub
 

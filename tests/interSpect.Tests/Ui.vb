@@ -10,9 +10,9 @@ Module Ui
 
     ''' <summary>
     ''' Runs Act on the dialog of type T (with this title, where one is given) once a modal loop
-    ''' shows it.
+    ''' shows it. The timer it returns can be stopped where no such dialog came.
     ''' </summary>
-    Sub WhenShown(Of T As Form)(ByVal Act As Action(Of T), Optional ByVal Title As String = Nothing)
+    Function WhenShown(Of T As Form)(ByVal Act As Action(Of T), Optional ByVal Title As String = Nothing) As Timer
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub(s, e)
                                 For Each f As Form In Application.OpenForms
@@ -24,7 +24,8 @@ Module Ui
                                 Next
                             End Sub
         tm.Start()
-    End Sub
+        Return tm
+    End Function
 
     ''' <summary>
     ''' Answers the next file dialog with this title by typing File and pressing Button.
