@@ -396,23 +396,23 @@ Module DataProcess
         Dim Ncolumns2 As Integer = Arr1.GetLength(1)
         Dim i, j As Integer
         ' With NewColAdd False the grid grows only to the array width. With True it appends as
-        ' many columns as the array has, on top of the existing ones. Either way values are
-        ' written from column 0 and row 0.
+        ' many columns as the array has, on top of the existing ones, and the values go into them;
+        ' otherwise they are written from column 0. Rows start at row 0.
         If NewColAdd = False Then
             If Ncolumns2 - Ncolumns > 0 Then
                 For i = 1 To Ncolumns2 - Ncolumns
                     DGV.Columns.Add("", "")
                     ' FillWeight defaults to 100 and the grid rejects a total above 65535. Without
                     ' lowering it, an array wider than about 655 columns could not be added.
-                    DGV.Columns(i - 1).FillWeight = 1
-                    DGV.Columns(i - 1).ValueType = GetType(Double)
+                    DGV.Columns(Ncolumns + i - 1).FillWeight = 1
+                    DGV.Columns(Ncolumns + i - 1).ValueType = GetType(Double)
                 Next i
             End If
         Else
             For i = 0 To Ncolumns2 - 1
                 DGV.Columns.Add("", "")
-                DGV.Columns(i).FillWeight = 1
-                DGV.Columns(i).ValueType = GetType(Double)
+                DGV.Columns(Ncolumns + i).FillWeight = 1
+                DGV.Columns(Ncolumns + i).ValueType = GetType(Double)
             Next i
         End If
         ' Rows are only added, never removed, so grid rows and columns beyond the array keep their
@@ -422,7 +422,7 @@ Module DataProcess
         End If
         For j = 0 To Ncolumns2 - 1
             For i = 0 To Nrows2 - 1
-                DGV.Rows(i).Cells(j).Value = Arr1(i, j)
+                DGV.Rows(i).Cells(j + If(NewColAdd, Ncolumns, 0)).Value = Arr1(i, j)
             Next i
         Next j
     End Sub
@@ -443,8 +443,8 @@ Module DataProcess
         If Ncolumns2 + NColStart - Ncolumns > 0 Then
             For i = 1 To Ncolumns2 + NColStart - Ncolumns
                 DGV.Columns.Add("", "")
-                DGV.Columns(i - 1).FillWeight = 1
-                DGV.Columns(i - 1).ValueType = GetType(Double)
+                DGV.Columns(Ncolumns + i - 1).FillWeight = 1
+                DGV.Columns(Ncolumns + i - 1).ValueType = GetType(Double)
             Next i
         End If
         ' Same for rows: 20 array rows at NRowStart 5 into a 15-row grid add 10 rows.
@@ -474,8 +474,8 @@ Module DataProcess
         If Ncolumns2 + NColStart - Ncolumns > 0 Then
             For i = 1 To Ncolumns2 + NColStart - Ncolumns
                 DGV.Columns.Add("", "")
-                DGV.Columns(i - 1).FillWeight = 1
-                DGV.Columns(i - 1).ValueType = GetType(Integer)
+                DGV.Columns(Ncolumns + i - 1).FillWeight = 1
+                DGV.Columns(Ncolumns + i - 1).ValueType = GetType(Integer)
             Next i
         End If
         ' NR is the number of rows still missing. Zero or negative means the grid is already tall
@@ -508,14 +508,14 @@ Module DataProcess
             If Ncolumns2 - Ncolumns > 0 Then
                 For i = 1 To Ncolumns2 - Ncolumns
                     DGV.Columns.Add("", "")
-                    DGV.Columns(i - 1).FillWeight = 1
-                    DGV.Columns(i - 1).ValueType = GetType(String)
+                    DGV.Columns(Ncolumns + i - 1).FillWeight = 1
+                    DGV.Columns(Ncolumns + i - 1).ValueType = GetType(String)
                 Next i
             End If
         Else
             For i = 0 To Ncolumns2 - 1
                 DGV.Columns.Add("", "")
-                DGV.Columns(i).ValueType = GetType(String)
+                DGV.Columns(Ncolumns + i).ValueType = GetType(String)
             Next i
 
         End If
@@ -525,7 +525,7 @@ Module DataProcess
         End If
         For j = 0 To Ncolumns2 - 1
             For i = 0 To Nrows2 - 1
-                DGV.Rows(i).Cells(j).Value = Arr1(i, j)
+                DGV.Rows(i).Cells(j + If(NewColAdd, Ncolumns, 0)).Value = Arr1(i, j)
             Next i
         Next j
 
@@ -548,13 +548,13 @@ Module DataProcess
             If Ncolumns2 - Ncolumns > 0 Then
                 For i = 1 To Ncolumns2 - Ncolumns
                     DGV.Columns.Add("", "")
-                    DGV.Columns(i).ValueType = GetType(Double)
+                    DGV.Columns(Ncolumns + i - 1).ValueType = GetType(Double)
                 Next i
             End If
         Else
             For i = 0 To Ncolumns2 - 1
                 DGV.Columns.Add("", "")
-                DGV.Columns(i).ValueType = GetType(Double)
+                DGV.Columns(Ncolumns + i).ValueType = GetType(Double)
             Next i
         End If
         If Nrows2 - Nrows > 0 Then
@@ -586,13 +586,13 @@ Module DataProcess
             If Ncolumns2 - Ncolumns > 0 Then
                 For i = 1 To Ncolumns2 - Ncolumns
                     DGV.Columns.Add("", "")
-                    DGV.Columns(i).ValueType = GetType(Double)
+                    DGV.Columns(Ncolumns + i - 1).ValueType = GetType(Double)
                 Next i
             End If
         Else
             For i = 0 To Ncolumns2 - 1
                 DGV.Columns.Add("", "")
-                DGV.Columns(i).ValueType = GetType(Double)
+                DGV.Columns(Ncolumns + i).ValueType = GetType(Double)
             Next i
         End If
         If Nrows2 - Nrows > 0 Then
@@ -626,13 +626,13 @@ Module DataProcess
             If Ncolumns2 - Ncolumns > 0 Then
                 For i = 1 To Ncolumns2 - Ncolumns
                     DGV.Columns.Add("", "")
-                    DGV.Columns(i).ValueType = GetType(Date)
+                    DGV.Columns(Ncolumns + i - 1).ValueType = GetType(Date)
                 Next i
             End If
         Else
             For i = 0 To Ncolumns2 - 1
                 DGV.Columns.Add("", "")
-                DGV.Columns(i).ValueType = GetType(Date)
+                DGV.Columns(Ncolumns + i).ValueType = GetType(Date)
             Next i
         End If
         If Nrows2 - Nrows > 0 Then
@@ -666,13 +666,13 @@ Module DataProcess
             If Ncolumns2 - Ncolumns > 0 Then
                 For i = 1 To Ncolumns2 - Ncolumns
                     DGV.Columns.Add("", "")
-                    DGV.Columns(i).ValueType = GetType(Integer)
+                    DGV.Columns(Ncolumns + i - 1).ValueType = GetType(Integer)
                 Next i
             End If
         Else
             For i = 0 To Ncolumns2 - 1
                 DGV.Columns.Add("", "")
-                DGV.Columns(i).ValueType = GetType(Integer)
+                DGV.Columns(Ncolumns + i).ValueType = GetType(Integer)
             Next i
         End If
         If Nrows2 - Nrows > 0 Then
@@ -705,13 +705,13 @@ Module DataProcess
             If Ncolumns2 - Ncolumns > 0 Then
                 For i = 0 To Ncolumns2 - Ncolumns - 1
                     DGV.Columns.Add("", "")
-                    DGV.Columns(i).ValueType = GetType(Integer)
+                    DGV.Columns(Ncolumns + i).ValueType = GetType(Integer)
                 Next i
             End If
         Else
             For i = 0 To Ncolumns2 - 1
                 DGV.Columns.Add("", "")
-                DGV.Columns(i).ValueType = GetType(Integer)
+                DGV.Columns(Ncolumns + i).ValueType = GetType(Integer)
             Next i
         End If
         If Nrows2 - Nrows > 0 Then
@@ -787,7 +787,7 @@ Module DataProcess
         ' more.
         Do While DGV.ColumnCount - 1 < Ncol
             DGV.Columns.Add("", "")
-            DGV.Columns(i).ValueType = GetType(Double)
+            DGV.Columns(DGV.ColumnCount - 1).ValueType = GetType(Double)
         Loop
         If Nrows2 - Nrows > 0 Then
             DGV.Rows.Add(Nrows2 - Nrows)
@@ -810,7 +810,7 @@ Module DataProcess
         ' Adds columns until index Ncol exists, as in the Double version.
         Do While DGV.ColumnCount - 1 < Ncol
             DGV.Columns.Add("", "")
-            DGV.Columns(i).ValueType = GetType(String)
+            DGV.Columns(DGV.ColumnCount - 1).ValueType = GetType(String)
         Loop
         If Nrows2 - Nrows > 0 Then
             DGV.Rows.Add(Nrows2 - Nrows)
@@ -833,7 +833,7 @@ Module DataProcess
         ' Adds columns until index Ncol exists, as in the Double version.
         Do While DGV.ColumnCount - 1 < Ncol
             DGV.Columns.Add("", "")
-            DGV.Columns(i).ValueType = GetType(Integer)
+            DGV.Columns(DGV.ColumnCount - 1).ValueType = GetType(Integer)
         Loop
         If Nrows2 - Nrows > 0 Then
             DGV.Rows.Add(Nrows2 - Nrows)
@@ -856,7 +856,7 @@ Module DataProcess
         ' Adds columns until index Ncol exists, as in the Double version.
         Do While DGV.ColumnCount - 1 < Ncol
             DGV.Columns.Add("", "")
-            DGV.Columns(i).ValueType = GetType(Date)
+            DGV.Columns(DGV.ColumnCount - 1).ValueType = GetType(Date)
         Loop
         If Nrows2 - Nrows > 0 Then
             DGV.Rows.Add(Nrows2 - Nrows)
@@ -879,7 +879,7 @@ Module DataProcess
         ' Adds columns until index Ncol exists, as in the Double version.
         Do While DGV.ColumnCount - 1 < Ncol
             DGV.Columns.Add("", "")
-            DGV.Columns(i).ValueType = GetType(Boolean)
+            DGV.Columns(DGV.ColumnCount - 1).ValueType = GetType(Boolean)
         Loop
         If Nrows2 - Nrows > 0 Then
             DGV.Rows.Add(Nrows2 - Nrows)
@@ -906,7 +906,7 @@ Module DataProcess
             For i = 1 To Ncolumns - Ncolumns2
                 DGVout.Columns.Add("", "")
                 ' New output columns take the type of the input column at the same index.
-                DGVout.Columns(i - 1).ValueType = DGVin.Columns(i - 1).ValueType
+                DGVout.Columns(Ncolumns2 + i - 1).ValueType = DGVin.Columns(Ncolumns2 + i - 1).ValueType
             Next i
         End If
         Nrows2 = DGVout.RowCount
@@ -1232,7 +1232,7 @@ Module DataProcess
                 While Not TextFileReader.EndOfData
                     currentrow = TextFileReader.ReadFields()
                     ' Columns are created from the first line only. A later line with more fields
-                    ' than it writes to a missing cell and throws.
+                    ' than it fills those columns and drops the rest.
                     If k = 0 Then
                         If RowHeader Then
                             HR = 1
@@ -1270,11 +1270,11 @@ Module DataProcess
                         ' With RowHeader the first field becomes the row header and the remaining
                         ' fields shift left by one column.
                         DGV.Rows(k).HeaderCell.Value = currentrow(0)
-                        For i = 1 To currentrow.GetLength(0) - 1
+                        For i = 1 To Math.Min(currentrow.GetLength(0), DGV.ColumnCount + 1) - 1
                             DGV.Rows(k).Cells(i - 1).Value = currentrow(i)
                         Next
                     Else
-                        For i = 0 To currentrow.GetLength(0) - 1
+                        For i = 0 To Math.Min(currentrow.GetLength(0), DGV.ColumnCount) - 1
                             DGV.Rows(k).Cells(i).Value = currentrow(i)
                         Next
                     End If

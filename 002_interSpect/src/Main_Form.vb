@@ -120,7 +120,7 @@ Public Class Main_Form
     ' Описываем действия при нажатии на btonOpenFile, которая открывает диалоговое окно выбора файла
     Private Sub btOpenFile_Click(sender As System.Object, e As System.EventArgs) Handles btOpenFile.Click
         ' One Catch covers every format, so all failures show the same message, except the dBASE
-        ' branch, which can end the application.
+        ' branch, whose load reports its own error.
         Try
             cbTable.Items.Clear()                                                   ' Очищаем список таблиц
             Dim openf As New OpenFileDialog                                         ' Объявляем переменную типа OpenFileDialog
@@ -134,56 +134,59 @@ Public Class Main_Form
                     ' Jet provider exists only for 32-bit processes.
                     Dim conSource As String = "Provider=Microsoft.jet.oledb.4.0;" & _
                     "Data Source=" & NFile                                          ' Описываем источник подключения
-                    Dim cn As OleDbConnection = New OleDbConnection()               ' Создаем подключение
-                    cn.ConnectionString = conSource                                 ' Задаем строку подключения
-                    cn.Open()                                                       ' Открываем базу
-                    ' Restrictions are catalog, schema, table name and table type; "TABLE" keeps
-                    ' user tables, and column 2 of each schema row is the table name.
-                    Dim dbTables As DataTable = cn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, _
-                                                    New Object() {Nothing, Nothing, Nothing, "TABLE"}) ' Определяем таблицы в базе
+                    Using cn As OleDbConnection = New OleDbConnection()             ' Создаем подключение
+                        cn.ConnectionString = conSource                             ' Задаем строку подключения
+                        cn.Open()                                                   ' Открываем базу
+                        ' Restrictions are catalog, schema, table name and table type; "TABLE" keeps
+                        ' user tables, and column 2 of each schema row is the table name.
+                        Dim dbTables As DataTable = cn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, _
+                                                        New Object() {Nothing, Nothing, Nothing, "TABLE"}) ' Определяем таблицы в базе
 
-                    For ii = 0 To dbTables.Rows.Count - 1                           ' В цикле проходим по всем таблицам
-                        cbTable.Items.Add(dbTables.Rows(ii).Item(2))                ' Заполняем комбо таблиц значениями
-                    Next
-                    ' A source without tables makes this throw, and the outer Catch shows the
-                    ' file-open error.
-                    cbTable.SelectedIndex = 0                                       ' Делаем выбранной первую таблицу
-                    dbTables.Dispose()                                              ' Освобождаем наборы таблиц
-                    cn.Close()                                                      ' Закрываем базу
+                        For ii = 0 To dbTables.Rows.Count - 1                       ' В цикле проходим по всем таблицам
+                            cbTable.Items.Add(dbTables.Rows(ii).Item(2))            ' Заполняем комбо таблиц значениями
+                        Next
+                        ' A source without tables makes this throw, and the outer Catch shows the
+                        ' file-open error.
+                        cbTable.SelectedIndex = 0                                   ' Делаем выбранной первую таблицу
+                        dbTables.Dispose()                                          ' Освобождаем наборы таблиц
+                        cn.Close()                                                  ' Закрываем базу
+                    End Using
                     GC.Collect()                                                    ' Делаем сбор мусора, чтобы очистить память
                 End If
                 If System.IO.Path.GetExtension(openf.SafeFileName) = ".xls" Then    ' Если файл имеет расширение xls
                     Dim conSource As String = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
                     "Data Source =" & NFile & ";Extended Properties=Excel 8.0"      ' Описываем источник подключения
-                    Dim cn As OleDbConnection = New OleDbConnection()               ' Создаем подключение
-                    cn.ConnectionString = conSource                                 ' Задаем строку подключения
-                    cn.Open()                                                       ' Открываем базу
-                    Dim dbTables As DataTable = cn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, _
-                                                New Object() {Nothing, Nothing, Nothing, "TABLE"}) ' Определяем таблицы в базе
+                    Using cn As OleDbConnection = New OleDbConnection()             ' Создаем подключение
+                        cn.ConnectionString = conSource                             ' Задаем строку подключения
+                        cn.Open()                                                   ' Открываем базу
+                        Dim dbTables As DataTable = cn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, _
+                                                    New Object() {Nothing, Nothing, Nothing, "TABLE"}) ' Определяем таблицы в базе
 
-                    For ii = 0 To dbTables.Rows.Count - 1                           ' В цикле проходим по всем таблицам
-                        cbTable.Items.Add(dbTables.Rows(ii).Item(2))                ' Заполняем комбо таблиц значениями
-                    Next
-                    cbTable.SelectedIndex = 0                                       ' Делаем выбранной первую таблицу
-                    dbTables.Dispose()                                              ' Освобождаем наборы таблиц
-                    cn.Close()                                                      ' Закрываем базу
+                        For ii = 0 To dbTables.Rows.Count - 1                       ' В цикле проходим по всем таблицам
+                            cbTable.Items.Add(dbTables.Rows(ii).Item(2))            ' Заполняем комбо таблиц значениями
+                        Next
+                        cbTable.SelectedIndex = 0                                   ' Делаем выбранной первую таблицу
+                        dbTables.Dispose()                                          ' Освобождаем наборы таблиц
+                        cn.Close()                                                  ' Закрываем базу
+                    End Using
                     GC.Collect()                                                    ' Делаем сбор мусора, чтобы очистить память
                 End If
                 If System.IO.Path.GetExtension(openf.SafeFileName) = ".xlsx" Then   ' Если файл имеет расширение xlsx
                     Dim conSource As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & _
                     "Data Source =" & NFile & ";Extended Properties=Excel 12.0"     ' Описываем источник подключения
-                    Dim cn As OleDbConnection = New OleDbConnection()               ' Создаем подключение
-                    cn.ConnectionString = conSource                                 ' Задаем строку подключения
-                    cn.Open()                                                       ' Открываем базу
-                    Dim dbTables As DataTable = cn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, _
-                                                New Object() {Nothing, Nothing, Nothing, "TABLE"}) ' Определяем таблицы в базе
+                    Using cn As OleDbConnection = New OleDbConnection()             ' Создаем подключение
+                        cn.ConnectionString = conSource                             ' Задаем строку подключения
+                        cn.Open()                                                   ' Открываем базу
+                        Dim dbTables As DataTable = cn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, _
+                                                    New Object() {Nothing, Nothing, Nothing, "TABLE"}) ' Определяем таблицы в базе
 
-                    For ii = 0 To dbTables.Rows.Count - 1                           ' В цикле проходим по всем таблицам
-                        cbTable.Items.Add(dbTables.Rows(ii).Item(2))                ' Заполняем комбо таблиц значениями
-                    Next
-                    cbTable.SelectedIndex = 0                                       ' Делаем выбранной первую таблицу
-                    dbTables.Dispose()                                              ' Освобождаем наборы таблиц
-                    cn.Close()                                                      ' Закрываем базу
+                        For ii = 0 To dbTables.Rows.Count - 1                       ' В цикле проходим по всем таблицам
+                            cbTable.Items.Add(dbTables.Rows(ii).Item(2))            ' Заполняем комбо таблиц значениями
+                        Next
+                        cbTable.SelectedIndex = 0                                   ' Делаем выбранной первую таблицу
+                        dbTables.Dispose()                                          ' Освобождаем наборы таблиц
+                        cn.Close()                                                  ' Закрываем базу
+                    End Using
                     GC.Collect()                                                    ' Делаем сбор мусора, чтобы очистить память
                 End If
                 If System.IO.Path.GetExtension(openf.SafeFileName) = ".dbf" Then    ' Если файл имеет расширение dbf
@@ -196,9 +199,9 @@ Public Class Main_Form
                     GrdDBF.ConString = "Provider=Microsoft.Jet.OLEDB.4.0;" & _
                     "Data Source=" & path & ";Extended Properties=dBASE IV" ' Задаем строку подключения
                     GrdDBF.SQL = "select GRID_CODE from " & openf.SafeFileName      ' Задаем SQL-запрос
-                    ' End stops the whole application at once, not just this handler, when the
-                    ' dBASE load reports failure; the outer Catch is never reached.
-                    If Not GrdDBF.GetConection(DGV_in, "\", "\") Then End           ' Открываем dbf
+                    ' When the dBASE load reports failure, it has shown its error and the handler
+                    ' stops; the outer Catch is never reached.
+                    If Not GrdDBF.GetConection(DGV_in, "\", "\") Then Exit Sub      ' Открываем dbf
                     cbField.Items.Clear() : cbCoordX.Items.Clear()                  ' Очищаем списки полей и координат
                     For ii = 0 To DGV_in.ColumnCount - 1                            ' Проходим по всем столбцам
                         cbField.Items.Add(DGV_in.Columns(ii).HeaderText) : cbCoordX.Items.Add(DGV_in.Columns(ii).HeaderText) ' Записываем названия в списки
@@ -310,19 +313,19 @@ Public Class Main_Form
                 ' Closing brackets are stripped from the chosen name so it cannot end the
                 ' bracketed identifier early.
                 GrdMDB.SQL = "select * from [" & cbTable.Text.Replace("]", "") & "]" ' Задаем SQL-запрос
-                ' As with the dBASE load, a False result ends the application through End.
-                If Not GrdMDB.GetConection(DGV_in, "\", "\") Then End               ' Открываем таблицу в ДГВ
+                ' As with the dBASE load, a False result has shown its error and ends the handler.
+                If Not GrdMDB.GetConection(DGV_in, "\", "\") Then Exit Sub          ' Открываем таблицу в ДГВ
             End If
             If Strings.Right(NFile, 3) = "xls" Then                                  ' Если файл .xls 
                 ' Excel sheets are read through the Jet provider with its default header setting,
                 ' so the first sheet row becomes the column names; a False result ends the
-                ' application.
+                ' handler.
                 If Not DataProcess.GetConection(DGV_in, "select * from [" & cbTable.Text.Replace("]", "") & "]", _
-                "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & NFile & ";Extended Properties=Excel 8.0;Mode=ReadWrite;Persist Security Info=False;") Then End
+                "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & NFile & ";Extended Properties=Excel 8.0;Mode=ReadWrite;Persist Security Info=False;") Then Exit Sub
             End If
             If IO.Path.GetExtension(NFile) = ".xlsx" Then                           ' Если файл.xlsx
                 If Not DataProcess.GetConection(DGV_in, "select * from [" & cbTable.Text.Replace("]", "") & _
-                "]", "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & NFile & ";Extended Properties=Excel 12.0;Mode=ReadWrite;Persist Security Info=False;") Then End
+                "]", "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & NFile & ";Extended Properties=Excel 12.0;Mode=ReadWrite;Persist Security Info=False;") Then Exit Sub
             End If
 
             GC.WaitForPendingFinalizers()                                           ' Ждем завершения финализаторов
@@ -473,6 +476,8 @@ Public Class Main_Form
                     ElseIf DlgIntr.cbMetods.SelectedIndex = 1 Then                          ' Квадратичный метод интерполяции
                         fi = approx.InterQuad(x, f, xi)                                         ' Вычисляем интерполяцию
                     End If
+                Else
+                    Exit Sub                                                                ' Интерполяция отменена
                 End If
                 ' ReDim Preserve keeps series 0 and adds slot 1.
                 ReDim Preserve ResFX(1), ResFY(1)                       ' Увеличиваем размерность результирующего масива
@@ -497,109 +502,113 @@ Public Class Main_Form
 
     ' Описываем расчет глубины
     Private Sub btCalcH_Click(sender As System.Object, e As System.EventArgs) Handles btCalcH.Click
-        If rbtHType1.Checked Then                                        ' Делаем обнаружение верхней кромки по всем гармоникам
-            Dim Rf As String = ""                                        ' Объявляем строку результата
-            Dim harm1, harm2 As Integer                                  ' Объявляем переменные гармоник
-            ' The text boxes take 1-based harmonic numbers; subtracting 1 gives indices into the
-            ' spectrum arrays. Harmonics 1 to 5 give indices 0 to 4 and five fit points. Both
-            ' numbers must lie between 1 and the spectrum length, the first not above the second,
-            ' and this handler has no Catch for bad input.
-            harm1 = CInt(tbHarm1.Text) - 1                               ' Задаем первую гармонику
-            harm2 = CInt(tbHarm2.Text) - 1                               ' Задаем последнюю гармонику
-            Dim red1(), hx(), fr(), wa(), lp() As Double                 ' Объявляем остальные массивы
+        Try
+            If rbtHType1.Checked Then                                    ' Делаем обнаружение верхней кромки по всем гармоникам
+                Dim Rf As String = ""                                    ' Объявляем строку результата
+                Dim harm1, harm2 As Integer                              ' Объявляем переменные гармоник
+                ' The text boxes take 1-based harmonic numbers; subtracting 1 gives indices into the
+                ' spectrum arrays. Harmonics 1 to 5 give indices 0 to 4 and five fit points. Both
+                ' numbers must lie between 1 and the spectrum length, the first not above the second;
+                ' other input ends in the Catch's error message.
+                harm1 = CInt(tbHarm1.Text) - 1                           ' Задаем первую гармонику
+                harm2 = CInt(tbHarm2.Text) - 1                           ' Задаем последнюю гармонику
+                Dim red1(), hx(), fr(), wa(), lp() As Double             ' Объявляем остальные массивы
 
-            ReDim red1(harm2 - harm1)                                    ' Задаем измерение массива Ln(A)                  
-            ReDim hx(harm2 - harm1)                                      ' Задаем измерение массива Глубина
-            ReDim fr(harm2 - harm1)                                      ' Задаем измерение массива Частота
-            ReDim wa(harm2 - harm1)                                      ' Задаем измерение массива Омега
-            ReDim lp(harm2 - harm1)                                      ' Задаем измерение массива Ln(F)
+                ReDim red1(harm2 - harm1)                                ' Задаем измерение массива Ln(A)                  
+                ReDim hx(harm2 - harm1)                                  ' Задаем измерение массива Глубина
+                ReDim fr(harm2 - harm1)                                  ' Задаем измерение массива Частота
+                ReDim wa(harm2 - harm1)                                  ' Задаем измерение массива Омега
+                ReDim lp(harm2 - harm1)                                  ' Задаем измерение массива Ln(F)
 
-            For i = harm1 To harm2                                       ' В цикле проходим по все зваданым гармоникам 
-                ' red1 receives harmonic numbers, the X of the plotted fit, and hx receives
-                ' periods; only wa and lp enter the fit.
-                red1(i - harm1) = Ngarm(i)                               ' Задаем значение натуральных гармоник
-                hx(i - harm1) = Tspect(i)                                ' Задаем значение периода гармоник
-                fr(i - harm1) = Fspect(i)                                ' Задаем значение частоты гармоник
-                wa(i - harm1) = Wspect(i)                                ' Задаем значение омеги гармоник
-                lp(i - harm1) = spA(i)                                   ' Задаем значение Ln(A)
-            Next
-
-            ' The fit is Ln|R| against ω over the chosen range; abc becomes the Y series of the
-            ' fit plot, and Rf is then extended and split on ';'.
-            Dim abc As Double() = approx.OLSLine(wa, lp, Rf)             ' Вычисляем коэффициент наклона и пома
-
-            Dim ar() As String                                           ' Объявляем массив результата
-            ' The harmonic range is appended as one more ';' field, so it becomes the last row of
-            ' the results table.
-            Rf = Rf & ";от " & tbHarm1.Text & " гарм. до " & tbHarm2.Text & " гарм."
-            ResHX = New Double(1)() {}                                   ' Задаем результирующий массив
-            ResHY = New Double(1)() {}                                   ' Задаем результирующий массив
-            ' Series 0 is the full spectrum, harmonic number against Ln|R|; series 1 is the fit
-            ' over the chosen range. GraphH draws both.
-            ResHX(0) = Ngarm                                             ' Задаем значение X
-            ResHY(0) = spA                                               ' Задаем значение Y
-            ResHX(1) = red1                                              ' Задаем значение Х
-            ResHY(1) = abc                                               ' Задаем значение Y
-            ar = Rf.Split(CChar(";"))                                    ' Задаем массив в ярлыке
-            GraphH()                                                     ' Запускаем метод прорисовки
-            DGV_h.Columns.Clear()                                        ' Очищаем таблицу
-            DataProcess.DGVWrite(ar, DGV_h, 0)                           ' Задаем значения в таблицу
-            DGV_h.Columns(0).HeaderText = "Результаты"                   ' Задаем заголовок таблицы
-            TabControl1.SelectedIndex = 2                                ' Меняем вкладку
-            DGV_h.AutoResizeColumns()                                    ' Авторазмер столбцов
-            CalcStatus(2) = True                                         ' Меняем статус расчета
-        ElseIf rbtHType2.Checked Then                                    ' Если делаем обнаружение верхней кромки в окне
-            ' In window mode tbHarm1 holds the window length in harmonics, not a harmonic number.
-            Dim winSize As Integer = CInt(tbHarm1.Text)                  ' Задаем длину окна
-            Dim leng As Integer = spA.GetLength(0)                       ' Узнаем длину масива по Y
-            Dim step1 As Integer = 1                                     ' Вычисляем длину шага
-
-            ' Windows slide by step1 harmonics and dim1 is the last window start, so there are
-            ' dim1 + 1 windows and the last one ends on the final harmonic: 50 harmonics with
-            ' winSize 10 give dim1 = 40 and 41 windows, the last covering indices 40 to 49.
-            ' winSize must not exceed the spectrum length. The formula only meets the array bound
-            ' exactly for step1 = 1, because CInt rounds halves to even.
-            Dim dim1 As Integer = CInt((leng / step1) - CInt(winSize / step1)) ' Вычисляем размер массива
-            Dim hx_(), lx_() As Double                                   ' Объявляем массив под глубину
-            ReDim hx_(dim1), lx_(dim1)                                   ' Присваиваем новый размер массива
-            For i = 0 To dim1                                            ' В цикле перебираем все расчетные значения
-
-                Dim ly_, wy_ As Double()                                 ' Объявляем массивы под разбиение
-                ReDim ly_(winSize - 1), wy_(winSize - 1)                 ' Присваиваем новый размер массива
-                Dim ii As Integer                                        ' Объявляем переменную под счет
-                For ii = 0 To winSize - 1                                ' В цикле проходим по всему размеру разбиения
-                    ' Each window pairs Ln|R| and ω at the same indices, starting at index step1 ×
-                    ' i.
-                    ly_(ii) = spA(ii + step1 * i)                        ' Присваиваем значения 
-                    wy_(ii) = Wspect(ii + step1 * i)
+                For i = harm1 To harm2                                   ' В цикле проходим по все зваданым гармоникам 
+                    ' red1 receives harmonic numbers, the X of the plotted fit, and hx receives
+                    ' periods; only wa and lp enter the fit.
+                    red1(i - harm1) = Ngarm(i)                           ' Задаем значение натуральных гармоник
+                    hx(i - harm1) = Tspect(i)                            ' Задаем значение периода гармоник
+                    fr(i - harm1) = Fspect(i)                            ' Задаем значение частоты гармоник
+                    wa(i - harm1) = Wspect(i)                            ' Задаем значение омеги гармоник
+                    lp(i - harm1) = spA(i)                               ' Задаем значение Ln(A)
                 Next
-                Dim abc As Double()                                      ' Объявляем массив результата
-                Dim Rf As String = ""
-                abc = approx.OLSLine(wy_, ly_, Rf)                       ' Вычисляем коэффициент наклона и пома
-                ' The depth for a window is the fourth ';' field of the text OLSLine leaves in Rf,
-                ' with its first two characters dropped; CDbl parses the rest with the current
-                ' culture, so that field layout must stay in step with OLSLine.
-                hx_(i) = CDbl(Rf.Split(CChar(";"))(3).Remove(0, 2))
-                ' The X of the depth plot is the window's 0-based starting index.
-                lx_(i) = i
-            Next
 
-            DGV_h.Columns.Clear()                                        ' Очищаем таблицу
-            DataProcess.DGVWrite(lx_, DGV_h, 0)                          ' Запись данных в ДГВ
-            DataProcess.DGVWrite(hx_, DGV_h, 1)                          ' Запись данных в ДГВ
-            DGV_h.Columns(0).HeaderText = "№ п/п"                        ' Задаем заголовок таблицы
-            DGV_h.Columns(1).HeaderText = "Глубина,м"                    ' Задаем заголовок таблицы
-            ' Window mode plots a single series, so the result arrays are reset to one slot.
-            ReDim ResHX(0), ResHY(0)                                     ' Задаем результирующий массив
-            ResHX(0) = lx_                                               ' Задаем значение X
-            ResHY(0) = hx_                                               ' Задаем значение Y
+                ' The fit is Ln|R| against ω over the chosen range; abc becomes the Y series of the
+                ' fit plot, and Rf is then extended and split on ';'.
+                Dim abc As Double() = approx.OLSLine(wa, lp, Rf)         ' Вычисляем коэффициент наклона и пома
 
-            GraphH()                                                     ' Запускаем метод прорисовки
-            TabControl1.SelectedIndex = 2                                ' Меняем вкладку
-            DGV_h.AutoResizeColumns()                                    ' Авторазмер столбцов
-            CalcStatus(2) = True                                         ' Меняем статус расчета
-        End If
-        GetAccess(sender, e)                                             ' Делаем закрытие доступа к кнопоки
+                Dim ar() As String                                       ' Объявляем массив результата
+                ' The harmonic range is appended as one more ';' field, so it becomes the last row of
+                ' the results table.
+                Rf = Rf & ";от " & tbHarm1.Text & " гарм. до " & tbHarm2.Text & " гарм."
+                ResHX = New Double(1)() {}                               ' Задаем результирующий массив
+                ResHY = New Double(1)() {}                               ' Задаем результирующий массив
+                ' Series 0 is the full spectrum, harmonic number against Ln|R|; series 1 is the fit
+                ' over the chosen range. GraphH draws both.
+                ResHX(0) = Ngarm                                         ' Задаем значение X
+                ResHY(0) = spA                                           ' Задаем значение Y
+                ResHX(1) = red1                                          ' Задаем значение Х
+                ResHY(1) = abc                                           ' Задаем значение Y
+                ar = Rf.Split(CChar(";"))                                ' Задаем массив в ярлыке
+                GraphH()                                                 ' Запускаем метод прорисовки
+                DGV_h.Columns.Clear()                                    ' Очищаем таблицу
+                DataProcess.DGVWrite(ar, DGV_h, 0)                       ' Задаем значения в таблицу
+                DGV_h.Columns(0).HeaderText = "Результаты"               ' Задаем заголовок таблицы
+                TabControl1.SelectedIndex = 2                            ' Меняем вкладку
+                DGV_h.AutoResizeColumns()                                ' Авторазмер столбцов
+                CalcStatus(2) = True                                     ' Меняем статус расчета
+            ElseIf rbtHType2.Checked Then                                ' Если делаем обнаружение верхней кромки в окне
+                ' In window mode tbHarm1 holds the window length in harmonics, not a harmonic number.
+                Dim winSize As Integer = CInt(tbHarm1.Text)              ' Задаем длину окна
+                Dim leng As Integer = spA.GetLength(0)                   ' Узнаем длину масива по Y
+                Dim step1 As Integer = 1                                 ' Вычисляем длину шага
+
+                ' Windows slide by step1 harmonics and dim1 is the last window start, so there are
+                ' dim1 + 1 windows and the last one ends on the final harmonic: 50 harmonics with
+                ' winSize 10 give dim1 = 40 and 41 windows, the last covering indices 40 to 49.
+                ' winSize must not exceed the spectrum length. The formula only meets the array bound
+                ' exactly for step1 = 1, because CInt rounds halves to even.
+                Dim dim1 As Integer = CInt((leng / step1) - CInt(winSize / step1)) ' Вычисляем размер массива
+                Dim hx_(), lx_() As Double                               ' Объявляем массив под глубину
+                ReDim hx_(dim1), lx_(dim1)                               ' Присваиваем новый размер массива
+                For i = 0 To dim1                                        ' В цикле перебираем все расчетные значения
+
+                    Dim ly_, wy_ As Double()                             ' Объявляем массивы под разбиение
+                    ReDim ly_(winSize - 1), wy_(winSize - 1)             ' Присваиваем новый размер массива
+                    Dim ii As Integer                                    ' Объявляем переменную под счет
+                    For ii = 0 To winSize - 1                            ' В цикле проходим по всему размеру разбиения
+                        ' Each window pairs Ln|R| and ω at the same indices, starting at index step1 ×
+                        ' i.
+                        ly_(ii) = spA(ii + step1 * i)                    ' Присваиваем значения 
+                        wy_(ii) = Wspect(ii + step1 * i)
+                    Next
+                    Dim abc As Double()                                  ' Объявляем массив результата
+                    Dim Rf As String = ""
+                    abc = approx.OLSLine(wy_, ly_, Rf)                   ' Вычисляем коэффициент наклона и пома
+                    ' The depth for a window is the fourth ';' field of the text OLSLine leaves in Rf,
+                    ' with its first two characters dropped; CDbl parses the rest with the current
+                    ' culture, so that field layout must stay in step with OLSLine.
+                    hx_(i) = CDbl(Rf.Split(CChar(";"))(3).Remove(0, 2))
+                    ' The X of the depth plot is the window's 0-based starting index.
+                    lx_(i) = i
+                Next
+
+                DGV_h.Columns.Clear()                                    ' Очищаем таблицу
+                DataProcess.DGVWrite(lx_, DGV_h, 0)                      ' Запись данных в ДГВ
+                DataProcess.DGVWrite(hx_, DGV_h, 1)                      ' Запись данных в ДГВ
+                DGV_h.Columns(0).HeaderText = "№ п/п"                    ' Задаем заголовок таблицы
+                DGV_h.Columns(1).HeaderText = "Глубина,м"                ' Задаем заголовок таблицы
+                ' Window mode plots a single series, so the result arrays are reset to one slot.
+                ReDim ResHX(0), ResHY(0)                                 ' Задаем результирующий массив
+                ResHX(0) = lx_                                           ' Задаем значение X
+                ResHY(0) = hx_                                           ' Задаем значение Y
+
+                GraphH()                                                 ' Запускаем метод прорисовки
+                TabControl1.SelectedIndex = 2                            ' Меняем вкладку
+                DGV_h.AutoResizeColumns()                                ' Авторазмер столбцов
+                CalcStatus(2) = True                                     ' Меняем статус расчета
+            End If
+            GetAccess(sender, e)                                         ' Делаем закрытие доступа к кнопоки
+        Catch ex As Exception
+            MessageBox.Show("Ошибка расчета глубины.", "Ошибка", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     ' Описываем расчет спектра
@@ -608,12 +617,14 @@ Public Class Main_Form
             ' Вычисляем спектр 
             Dim fur As Double(,)                                        ' Объявляем переменную подсчета Фурье
             ' The interpolation choice is read again here, so switching the radio button after the
-            ' field step changes which series is transformed; with interpolation chosen, fi must
-            ' already be filled by the field step.
+            ' field step changes which series is transformed; with interpolation chosen, fi and xi
+            ' must already be filled by the field step.
+            Dim xs() As Double = x                                      ' Координаты преобразуемого ряда
             If rbtInterFalse.Checked Then
                 fur = Spectr.fourier(f)                                 ' Для исходных данных
             Else
                 fur = Spectr.fourier(fi)                                ' Для интерполированных данных
+                xs = xi
             End If
             ' Row 0 of fur is skipped, so every spectrum array has one element fewer than fur has
             ' rows and index k holds harmonic k + 1. Column 2 of fur is taken as the amplitude;
@@ -623,12 +634,12 @@ Public Class Main_Form
             ReDim Tspect(fur.GetLength(0) - 2)                          ' Задаем количество T
             ReDim Fspect(fur.GetLength(0) - 2)                          ' Задаем количество F
             ReDim Wspect(fur.GetLength(0) - 2)                          ' Задаем количество ω
-            ' The step is taken from the first two coordinates only, so x must hold at least two
-            ' values and be evenly spaced for T, F and ω to be right.
-            Dim shgx As Double = x(1) - x(0)                            ' Задаем шаг по оси X
+            ' The step is taken from the first two coordinates of the transformed series only, so
+            ' they must hold at least two values and be evenly spaced for T, F and ω to be right.
+            Dim shgx As Double = xs(1) - xs(0)                          ' Задаем шаг по оси X
             ' Profile length counts one step per point, matching tbLen: 10 points at step 1 give
             ' tx = 10, not 9.
-            Dim tx As Double = shgx * x.Length                           ' Определяем протяженность поля 
+            Dim tx As Double = shgx * xs.Length                          ' Определяем протяженность поля 
             ' fx is the spacing between harmonic frequencies: with tx = 10 it is 0.1, so harmonic
             ' i has frequency i × 0.1.
             Dim fx As Double = 1 / tx                                   ' Определяем центральную частоту
@@ -787,9 +798,8 @@ Public Class Main_Form
     ' При открытии фалов открываем доступ ко всем формам
     Public Sub GetAccess(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        ' Each branch keys on the button instance passed as sender. The menu items wired in New
-        ' call the same handlers with themselves as sender, so a run started from the menu matches
-        ' no branch here and leaves the enabled state and the prompt unchanged.
+        ' Each branch keys on the button instance passed as sender, or on the menu item wired to
+        ' the same handler in New, which passes itself as sender.
         If sender Is btOpenFile Or sender Is btTable Then
             gb1.Enabled = True : gb2.Enabled = True : gb3.Enabled = False
             btField.Enabled = True
@@ -807,7 +817,7 @@ Public Class Main_Form
 
         ' After the field step the spectrum becomes available; depth stays locked until a spectrum
         ' exists.
-        If sender Is btField Then
+        If sender Is btField Or sender Is mnCalcField Then
             gb1.Enabled = True : gb2.Enabled = True : gb3.Enabled = False
             btField.Enabled = True
             btCalcSpect.Enabled = True
@@ -822,7 +832,7 @@ Public Class Main_Form
             tbCmd.Text = "Расчитайте спектр."
         End If
 
-        If sender Is btCalcSpect Then
+        If sender Is btCalcSpect Or sender Is mnCalcSpect Then
             gb1.Enabled = True : gb2.Enabled = True : gb3.Enabled = True
             btField.Enabled = True
             btCalcSpect.Enabled = True
@@ -839,7 +849,7 @@ Public Class Main_Form
 
         ' Finishing the depth step only updates the prompt; the enabled state from the spectrum
         ' step stays.
-        If sender Is btCalcH Then
+        If sender Is btCalcH Or sender Is mnCalcH Then
             tbCmd.Text = "Спасибо! Расчет окончен."
         End If
 

@@ -63,9 +63,8 @@ Module MatrixCalc
                 n = Arr1.GetLength(0)
 
                 q = Arr2.GetLength(0)
-                ' A mismatch of inner dimensions calls End, which stops the whole application
-                ' instead of raising an exception.
-                If Not q = Arr1.GetLength(1) Then End
+                ' A mismatch of inner dimensions raises an exception for the caller.
+                If Not q = Arr1.GetLength(1) Then Throw New ArgumentException("Число столбцов левой матрицы не равно числу строк правой.")
 
                 m = Arr2.GetLength(1)
 
@@ -92,6 +91,15 @@ Module MatrixCalc
         q = Arr1.GetLength(1)
         ' A non-square matrix gives 0.
         If Not q = n Then Return 0
+        If n = 1 Then Return Arr1(0, 0)
+        ' From 4x4 up the determinant is expanded along row 0 by its cofactors.
+        If n > 3 Then
+            Dim s As Double = 0
+            For j = 0 To q - 1
+                s += (-1) ^ j * Arr1(0, j) * MatDet(MatMinor(Arr1, 0, j))
+            Next
+            Return s
+        End If
             ' Adds the products along the q diagonals that wrap to the right, then subtracts the
             ' products along those that wrap to the left. For a 3x3 matrix the first right
             ' diagonal after the main one is (0,1), (1,2), (2,0).

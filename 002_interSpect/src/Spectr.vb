@@ -40,9 +40,9 @@ Module Spectr
 
             'Амп. и фаза
             S1(fn, 2) = Math.Sqrt(SpR(fn) ^ 2 + SpF(fn) ^ 2)
-            ' Atan of a single quotient keeps the phase between -90 and 90 degrees. When SpR is
-            ' zero the quotient is infinite, or NaN if SpF is zero too.
-            S1(fn, 3) = Math.Atan(-SpF(fn) / SpR(fn)) * 180 / Math.PI
+            ' Atan2 keeps the quadrant, so the phase runs from -180 to 180 degrees and R·cos(θ + φ)
+            ' gives back SpR·cos θ + SpF·sin θ; a zero harmonic has phase 0.
+            S1(fn, 3) = Math.Atan2(-SpF(fn), SpR(fn)) * 180 / Math.PI
 
             'Энергия
             S1(fn, 4) = S1(fn, 2) ^ 2
@@ -78,7 +78,7 @@ Module Spectr
 
             'Амп. и фаза
             S1(fn, 2) = Math.Sqrt(SpR(fn) ^ 2 + SpF(fn) ^ 2)
-            S1(fn, 3) = Math.Atan(-SpF(fn) / SpR(fn)) * 180 / Math.PI
+            S1(fn, 3) = Math.Atan2(-SpF(fn), SpR(fn)) * 180 / Math.PI
 
             'Энергия
             S1(fn, 4) = S1(fn, 2) ^ 2
@@ -116,7 +116,7 @@ Module Spectr
 
             'Амп. и фаза
             S1(fn, 2) = Math.Sqrt(SpR(fn) ^ 2 + SpF(fn) ^ 2)
-            S1(fn, 3) = Math.Atan(-SpF(fn) / SpR(fn)) * 180 / Math.PI
+            S1(fn, 3) = Math.Atan2(-SpF(fn), SpR(fn)) * 180 / Math.PI
 
             'Энергия
             S1(fn, 4) = S1(fn, 2) ^ 2
@@ -145,7 +145,7 @@ Module Spectr
             'Корелляционные круги 
             S_c(Int_4i, 0) = Math.Sqrt(Rn ^ 2 + in_n ^ 2)
             ' This phase stays in radians, unlike column 3 of fourier, which is in degrees.
-            S_c(Int_4i, 1) = Math.Atan(-in_n / Rn)
+            S_c(Int_4i, 1) = Math.Atan2(-in_n, Rn)
             'Функция когерентности
             S_c(Int_4i, 2) = S_c(Int_4i, 0) / Math.Sqrt(S_1(Int_4i, 4) * S_2(Int_4i, 4))
         Next
@@ -166,7 +166,7 @@ Module Spectr
 
             'Корелляционные круги 
             S_c(Int_4i, 0) = Math.Sqrt(Rn ^ 2 + in_n ^ 2)
-            S_c(Int_4i, 1) = Math.Atan(-in_n / Rn)
+            S_c(Int_4i, 1) = Math.Atan2(-in_n, Rn)
             'Функция когерентности
             S_c(Int_4i, 2) = S_c(Int_4i, 0) / Math.Sqrt(S_1(Int_4i, 4) * S_2(Int_4i, 4))
         Next
@@ -193,8 +193,9 @@ Module Spectr
                 Summ += R(In_k) * Math.Cos(2 * Math.PI * In_k * (Int_i) / k + F(In_k) * Math.PI / 180)
             Next
 
-            ' Each sample is rounded to two decimals.
-            S_Id(n) = Math.Round(R(0) + 2 * Summ - R(N_c) * Math.Cos(2 * Math.PI * N_c * (Int_i) / k), 2)
+            ' Each sample is rounded to two decimals. The phases of harmonics 0 and N_c give their
+            ' signs.
+            S_Id(n) = Math.Round(R(0) * Math.Cos(F(0) * Math.PI / 180) + 2 * Summ + R(N_c) * Math.Cos(2 * Math.PI * N_c * (Int_i) / k + F(N_c) * Math.PI / 180), 2)
             Int_i = Int_i + 1
         Next
         Return S_Id
@@ -219,7 +220,7 @@ Module Spectr
                 Summ += R(In_k) * Math.Cos(2 * Math.PI * In_k * (Int_i) / k + F(In_k) * Math.PI / 180)
             Next
 
-            S_Id(n) = Math.Round(R(0) + 2 * Summ - R(N_c) * Math.Cos(2 * Math.PI * N_c * (Int_i) / k), 2)
+            S_Id(n) = Math.Round(R(0) * Math.Cos(F(0) * Math.PI / 180) + 2 * Summ + R(N_c) * Math.Cos(2 * Math.PI * N_c * (Int_i) / k + F(N_c) * Math.PI / 180), 2)
             Int_i = Int_i + 1
         Next
         Return S_Id

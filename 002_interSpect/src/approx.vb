@@ -39,11 +39,11 @@ Module approx
         Dim yl(xn.GetLength(0) - 1) As Double
 
         For i = 0 To xn.GetLength(0) - 1
-            ' Xi must be ascending. Intervals are half-open, so an xn below Xi(0), above the last
-            ' Xi or equal to it matches none and stays 0. Example: Xi = {0, 2}, Yi = {1, 5}, xn =
-            ' 1 gives a = 2 and b = 1, so the result is 3.
+            ' Xi must be ascending. Intervals are half-open but for the last, which holds the last
+            ' Xi, so an xn below Xi(0) or above the last Xi matches none and stays 0. Example: Xi =
+            ' {0, 2}, Yi = {1, 5}, xn = 1 gives a = 2 and b = 1, so the result is 3.
             For j = 0 To Xi.GetLength(0) - 2
-                If xn(i) >= Xi(j) And xn(i) < Xi(j + 1) Then
+                If xn(i) >= Xi(j) And (xn(i) < Xi(j + 1) Or (j = Xi.GetLength(0) - 2 And xn(i) = Xi(j + 1))) Then
                     a = (Yi(j + 1) - Yi(j)) / (Xi(j + 1) - Xi(j))
                     b = Yi(j) - a * Xi(j)
                     yl(i) = a * xn(i) + b
@@ -75,8 +75,8 @@ Module approx
                     a = (Yi(0) - Yi(1)) / (Xi(0) - Xi(1))
                     b = Yi(0) - a * Xi(0)
                 End If
-                ' Right of the last Xi the last segment is extended.
-                If xn(i) > Xi(Xi.GetLength(0) - 1) Then
+                ' From the last Xi on the last segment is extended.
+                If xn(i) >= Xi(Xi.GetLength(0) - 1) Then
                     a = (Yi(Xi.GetLength(0) - 1) - Yi(Xi.GetLength(0) - 2)) / (Xi(Xi.GetLength(0) - 1) - Xi(Xi.GetLength(0) - 2))
                     b = Yi(Xi.GetLength(0) - 2) - a * Xi(Xi.GetLength(0) - 2)
                 End If
@@ -106,11 +106,12 @@ Module approx
         ReDim Kxy(2)
         For j = 0 To xn.GetLength(0) - 1
             ' The coefficients come from the parabola through Xi(i), Xi(i+1) and Xi(i+2), and i
-            ' only goes up to Length − 3. A point that matches no interval keeps the previous Kxy,
-            ' which is zero for the first point.
+            ' only goes up to Length − 3, so the last parabola also serves the last interval up to
+            ' and including the last Xi. A point outside Xi keeps the previous Kxy, which is zero
+            ' for the first point.
             For i = 0 To Xi.GetLength(0) - 3
                 Dim yxp(2) As Double
-                If xn(j) >= Xi(i) And xn(j) < Xi(i + 1) Then
+                If xn(j) >= Xi(i) And (xn(j) < Xi(i + 1) Or (i = Xi.GetLength(0) - 3 And xn(j) <= Xi(i + 2))) Then
                     For k = 0 To 2
                         A(k, 0) = Xi(i + k) ^ 2
                         A(k, 1) = Xi(i + k)
@@ -274,7 +275,7 @@ Module approx
             dy = y(ness + 1) - y(ness)
             dz = z(ness + 1) - z(ness)
             ' sdx is the horizontal length of the segment. A purely vertical segment makes it 0,
-            ' and X0 and Y0 become NaN.
+            ' and the point keeps the X and Y of its upper station.
             sdx = Math.Sqrt(dx ^ 2 + dy ^ 2)
 
             DL = hp(i) - Lin
@@ -283,8 +284,12 @@ Module approx
             ' 2.5, rx = 3 and ry = 4, so the point is (3, 4, 2.5).
             sdz = sdx / DH * DL
             sdy = dz / DH * DL
-            rx = dx / sdx * sdz
-            ry = dy / sdx * sdz
+            If sdx = 0 Then
+                rx = 0 : ry = 0
+            Else
+                rx = dx / sdx * sdz
+                ry = dy / sdx * sdz
+            End If
             X0 = x(ness) + rx
             Y0 = y(ness) + ry
             Z0 = z(ness) + sdy

@@ -37,7 +37,7 @@ Public Class dialOpenTxt
         Me.Close()
     End Sub
 
-    Private Sub CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkbTab.CheckedChanged, chkbSpace.CheckedChanged, chkbPoint.CheckedChanged, chkbOther.CheckedChanged, chkbDash.CheckedChanged, chkbComma.CheckedChanged, chkbColHead.CheckedChanged, chkbRowHead.CheckedChanged
+    Private Sub CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkbTab.CheckedChanged, chkbSpace.CheckedChanged, chkbPoint.CheckedChanged, chkbOther.CheckedChanged, chkbDash.CheckedChanged, chkbComma.CheckedChanged, chkbColHead.CheckedChanged, chkbRowHead.CheckedChanged, tbOtherSep.TextChanged
         Dim separators As String() = Nothing
         Dim i As Integer = 0
 
@@ -70,7 +70,8 @@ Public Class dialOpenTxt
             i = i + 1
         End If
 
-        If chkbOther.Checked Then
+        ' An empty "other" separator is left out: the parser takes no empty delimiter.
+        If chkbOther.Checked AndAlso tbOtherSep.Text <> "" Then
             ReDim Preserve separators(i)
             separators(i) = tbOtherSep.Text
             i = i + 1
@@ -79,7 +80,11 @@ Public Class dialOpenTxt
         Sep = separators
         ' Clearing the columns also removes the old rows before the grid is rebuilt.
         DataGridView1.Columns.Clear()
-        OpenTxttoDGV(DataGridView1, Sep, chkbColHead.Checked, chkbRowHead.Checked)
+        Try
+            OpenTxttoDGV(DataGridView1, Sep, chkbColHead.Checked, chkbRowHead.Checked)
+        Catch ex As FileIO.MalformedLineException
+            ' The preview stops at a line the parser cannot split; loading the file reports it.
+        End Try
     End Sub
     Public Sub OpenTxttoDGV(ByVal DGV As DataGridView, Optional ByVal Separator As String() = Nothing, Optional ByVal ColHeader As Boolean = True, Optional ByVal RowHeader As Boolean = False)
         If Separator Is Nothing Then Separator = {" "}
@@ -119,13 +124,14 @@ Public Class dialOpenTxt
 
                 If RowHeader Then
                     ' The first field becomes the row header, and the rest shift left by one to
-                    ' match the columns built from field 1.
+                    ' match the columns built from field 1. Fields past the columns built from the
+                    ' first line are not shown.
                     DGV.Rows(i).HeaderCell.Value = currentRow(0)
-                    For ii As Integer = 1 To currentRow.GetLength(0) - 1
+                    For ii As Integer = 1 To Math.Min(currentRow.GetLength(0), DGV.ColumnCount + 1) - 1
                         DGV.Rows(i).Cells(ii - 1).Value = currentRow(ii)
                     Next
                 Else
-                    For ii As Integer = 0 To currentRow.GetLength(0) - 1
+                    For ii As Integer = 0 To Math.Min(currentRow.GetLength(0), DGV.ColumnCount) - 1
                         DGV.Rows(i).Cells(ii).Value = currentRow(ii)
                     Next
                 End If

@@ -117,10 +117,9 @@ Public Class matrix
         Dim L1 As Integer = Arr1.GetLength(0)
         Dim LR As Integer = Arr2.GetLength(0), LC As Integer = Arr2.GetLength(1)
 
-        ' A mismatch in the inner dimension runs End, which terminates the whole application
-        ' instead of throwing.
+        ' A mismatch in the inner dimension raises an exception for the caller.
         If LR <> Arr1.GetLength(1) Then
-            End
+            Throw New ArgumentException("Число столбцов левой матрицы не равно числу строк правой.")
         End If
         Dim B(L1 - 1, LC - 1) As Double
         Dim C As Double
@@ -148,6 +147,13 @@ Public Class matrix
         ' Non-square input returns 0 instead of failing.
         If LC <> LR Then 'Только если матрица квадратная
             Return 0
+        ElseIf LR = 1 Then
+            MatDet = Arr1(0, 0)
+        ElseIf LR > 3 Then 'Разложение по первой строке для > 3х3
+            MatDet = 0
+            For i = 0 To LC - 1
+                MatDet += ((-1) ^ i) * Arr1(0, i) * Me.MatDet(MatMinor(Arr1, 0, i))
+            Next
         Else
             ' Sums of products along wrapped diagonals; for 3×3 this is the rule of Sarrus. The
             ' forward terms are A00·A11·A22, A01·A12·A20 and A02·A10·A21.
@@ -181,7 +187,6 @@ Public Class matrix
                 Next
                 MatDet = w - p 'Вычислить разность
             Else
-                ' A matrix smaller than 2×2 also reaches this line and indexes out of range.
                 MatDet = Arr1(0, 0) * Arr1(1, 1) - Arr1(0, 1) * Arr1(1, 0)
             End If
         End If
@@ -236,8 +241,9 @@ Public Class matrix
     ''' Обратная матрица
     ''' </summary>
     Public Function MatrixRev(ByVal Arr1(,) As Double) As Double(,)
-        ' A singular matrix makes 1/det infinite.
-        Return MatN(MatUni(Arr1), 1 / MatDet(Arr1))
+        ' The inverse is the transposed cofactor matrix over the determinant. A singular matrix
+        ' makes 1/det infinite.
+        Return MatN(MatrixCalc.MatTransp(MatUni(Arr1)), 1 / MatDet(Arr1))
     End Function
 
     ''' <summary>

@@ -13,6 +13,7 @@ Namespace Global.System.Data.OleDb
     ''' A connection: Data Source, Provider and Extended Properties of the connection string.
     ''' </summary>
     Public Class OleDbConnection
+        Implements IDisposable
 
         Public Property ConnectionString As String = ""
 
@@ -21,6 +22,10 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Sub Close()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Close()
         End Sub
 
         Private Function Part(ByVal Key As String) As String

@@ -72,6 +72,34 @@ Public Class LoadTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DBaseThatFailsToLoadIsReportedAndTheWindowKeepsItsProfile()
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "interSpect-bad.dbf")
+        File.WriteAllText(bad, "no table")
+        Using f As Main_Form = LoadedForm()
+            Dim shown As Boolean = False
+            WhenShown(Of Form)(Sub(m)
+                                   shown = True
+                                   m.Close()
+                               End Sub, "Ошибка")
+            OpenFile(f, bad)
+            Assert.True(shown)
+            Assert.Equal({"x", "field"}, f.cbCoordX.Items.Cast(Of String))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextPreviewTakesLongerLinesAndTheOtherSeparator()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "interSpect-ragged.txt")
+        IO.File.WriteAllLines(file, {"x field", "1 2", "3 4 5"})
+        Using d As New dialOpenTxt(file)
+            Assert.Equal("3", d.DataGridView1.Rows(1).Cells(0).Value)
+            d.chkbOther.Checked = True
+            d.tbOtherSep.Text = ";"
+            Assert.Equal({" ", ";"}, d.Separator)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("select * from [nosheet$]")>
     <InlineData("select x, field from [profile$]")>

@@ -49,6 +49,39 @@ Public Class MainFormTests
             f.btField.PerformClick()
             Assert.Equal(31.0, CDbl(f.DGV_inter.Rows(42).Cells(0).Value))
             Assert.True(f.DGV_inter.Rows(43).IsNewRow)
+            ' The spectrum of the interpolated series takes its step from X_i: T = 43 · 1.5.
+            f.btCalcSpect.PerformClick()
+            Assert.Equal(64.5, CDbl(f.DGV_Spect.Rows(0).Cells(1).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancelledInterpolationLeavesTheFieldStepUndone()
+        Using f As Main_Form = LoadedForm()
+            f.rbtInterTrue.Checked = True
+            Dim shown As Boolean = False
+            WhenShown(Of dialInterpolate)(Sub(d) d.Button2.PerformClick())
+            Dim closer As Timer = WhenShown(Of Form)(Sub(m)
+                                                         shown = True
+                                                         m.Close()
+                                                     End Sub, "Ошбика")
+            f.btField.PerformClick()
+            closer.Stop()
+            Assert.False(shown)
+            Assert.Null(f.PicBox1.Image)
+            Assert.False(f.btCalcSpect.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StepsFromTheMenuUnlockTheNextStep()
+        Using f As Main_Form = LoadedForm()
+            f.mnCalcField.PerformClick()
+            Assert.True(f.btCalcSpect.Enabled And f.mnCalcSpect.Enabled)
+            f.mnCalcSpect.PerformClick()
+            Assert.True(f.btCalcH.Enabled And f.mnCalcH.Enabled)
+            f.mnCalcH.PerformClick()
+            Assert.Equal("Спасибо! Расчет окончен.", f.tbCmd.Text)
         End Using
     End Sub
 
@@ -76,6 +109,15 @@ Public Class MainFormTests
             Assert.True(CountColor(f.PicBox3, Color.Blue) > 0, "spectrum")
             Assert.True(CountColor(f.PicBox3, Color.Red) > 0, "fitted line")
             Assert.Equal("Спасибо! Расчет окончен.", f.tbCmd.Text)
+            ' A harmonic past the 32 of the spectrum is reported.
+            f.tbHarm2.Text = "40"
+            Dim shown As Boolean = False
+            WhenShown(Of Form)(Sub(m)
+                                   shown = True
+                                   m.Close()
+                               End Sub, "Ошибка")
+            f.btCalcH.PerformClick()
+            Assert.True(shown)
         End Using
     End Sub
 
