@@ -73,7 +73,7 @@ Partial Public Class GraphLainArrSet
     End Sub
 
 
-    Private Sub GraphSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GraphLainArrSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Load runs when the form is first shown, so fonts and button colours set by the caller
         ' before ShowDialog appear in the preview labels. Name colours are read from the buttons'
         ' BackColor, which is where the chosen colours are kept.
@@ -114,7 +114,7 @@ Partial Public Class GraphLainArrSet
         End If
     End Sub
 
-    Private Sub vsbLineWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxXLineWeight.Scroll
+    Private Sub vsbAxXLineWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxXLineWeight.Scroll
         ' The floor of 1 is checked on the text as it stands, before this scroll's step. Text that
         ' is not a number, or a value below 1, is reset to 1 and the step is dropped; a step down
         ' stops at 1.
@@ -198,7 +198,7 @@ Partial Public Class GraphLainArrSet
         End If
     End Sub
 
-    Private Sub VScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxYLineWeight.Scroll
+    Private Sub vsbAxYLineWeight_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles vsbAxYLineWeight.Scroll
         ' This follows the same rule as the X axis weight. The floor of 1 is checked before the
         ' step and kept by it, and the up arrow adds 1.
         If Not IsNumeric(tbAxYWeight.Text) OrElse (CType(tbAxYWeight.Text, Integer) < 1) Then

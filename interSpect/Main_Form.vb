@@ -77,7 +77,7 @@ Public Class Main_Form
     End Sub
 
     ' Описываем действия при загрузке приложения
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Form_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' This default is replaced a few lines down by entry 0 of the settings file.
         rbtXType2.Checked = True                            ' Делаем активным 2-й пункт вызбора - количество точек

@@ -139,7 +139,7 @@ Public Class dialSaveTxt
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles chkbPreview.CheckedChanged
+    Private Sub chkbPreview_CheckedChanged(sender As Object, e As EventArgs) Handles chkbPreview.CheckedChanged
         If chkbPreview.Checked Then
             rtb_Sample.Text = ""
             SamplDGVtoTXT(DGV_in, Sep, chkbColHead.Checked, chkbRowHead.Checked)
