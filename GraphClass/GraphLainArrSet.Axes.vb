@@ -98,11 +98,11 @@ Partial Public Class GraphLainArrSet
     End Sub
 
     Private Sub btAxXFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAxXFont.Click
-        Dim Pov = New Windows.Forms.FontDialog
+        Dim FontDlg = New Windows.Forms.FontDialog
         ' The dialog starts from the current axis font. AxisXFont is replaced only on OK.
-        Pov.Font = AxisXFont
-        If Pov.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            AxisXFont = Pov.Font
+        FontDlg.Font = AxisXFont
+        If FontDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            AxisXFont = FontDlg.Font
         End If
     End Sub
 
@@ -183,10 +183,10 @@ Partial Public Class GraphLainArrSet
     End Sub
 
     Private Sub btAxYFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAxYFont.Click
-        Dim Pov = New Windows.Forms.FontDialog
-        Pov.Font = AxisYFont
-        If Pov.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            AxisYFont = Pov.Font
+        Dim FontDlg = New Windows.Forms.FontDialog
+        FontDlg.Font = AxisYFont
+        If FontDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            AxisYFont = FontDlg.Font
         End If
     End Sub
 

@@ -65,28 +65,28 @@ Partial Public Class GraphLainArrSet
     End Sub
 
     Private Sub btGraphNameFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGraphNameFont.Click
-        Dim FontDialogEx As New FontDialog
-        FontDialogEx.Font = GraphNameFont
-        If FontDialogEx.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            GraphNameFont = FontDialogEx.Font
+        Dim FontDlg As New FontDialog
+        FontDlg.Font = GraphNameFont
+        If FontDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            GraphNameFont = FontDlg.Font
             lbGraphName.Font = GraphNameFont
         End If
     End Sub
 
     Private Sub btAxXNameFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAxXNameFont.Click
-        Dim FontDialogEx As New FontDialog
-        FontDialogEx.Font = AxisXNameFont
-        If FontDialogEx.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            AxisXNameFont = FontDialogEx.Font
+        Dim FontDlg As New FontDialog
+        FontDlg.Font = AxisXNameFont
+        If FontDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            AxisXNameFont = FontDlg.Font
             lbAxXName.Font = AxisXNameFont
         End If
     End Sub
 
     Private Sub btAxYNameFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAxYNameFont.Click
-        Dim FontDialogEx As New FontDialog
-        FontDialogEx.Font = AxisYNameFont
-        If FontDialogEx.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            AxisYNameFont = FontDialogEx.Font
+        Dim FontDlg As New FontDialog
+        FontDlg.Font = AxisYNameFont
+        If FontDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            AxisYNameFont = FontDlg.Font
             lbAxYName.Font = AxisYNameFont
         End If
     End Sub

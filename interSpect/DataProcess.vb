@@ -299,15 +299,15 @@ Module DataProcess
     ''' </summary>
     ''' <param name="DGV">DataGridView name </param>
     ''' <param name="K">index columns</param>
-    ''' <param name="Rqaun">index rows</param>
+    ''' <param name="Nrows">count rows</param>
     ''' <returns>double array</returns>
-    Function DGVRead(ByVal DGV As DataGridView, ByVal K As Integer, ByVal Rqaun As Integer) As Double()
+    Function DGVRead(ByVal DGV As DataGridView, ByVal K As Integer, ByVal Nrows As Integer) As Double()
 
-        ' Rqaun rows are taken from the top without checking the grid, so it must not exceed
+        ' Nrows rows are taken from the top without checking the grid, so it must not exceed
         ' RowCount. DBNull cells become NaN.
-        Dim Arr(0 To Rqaun - 1) As Double
+        Dim Arr(0 To Nrows - 1) As Double
         Dim i As Integer
-        For i = 0 To Rqaun - 1
+        For i = 0 To Nrows - 1
             If IsDBNull(DGV.Rows(i).Cells(K).Value) Then
                 Arr(i) = System.Double.NaN
             Else

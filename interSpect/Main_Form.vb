@@ -682,17 +682,17 @@ Public Class Main_Form
 
     ' Описываем сохранение в текст табличных данных
     Private Sub btSave_Click(sender As System.Object, e As System.EventArgs) Handles btSave.Click
-        Dim ecv As DataGridView = Nothing
+        Dim grid As DataGridView = Nothing
         ' The saved grid follows the visible tab: 0 input, 1 spectrum, 2 depth.
-        If TabControl1.SelectedIndex = 0 Then ecv = DGV_in
-        If TabControl1.SelectedIndex = 1 Then ecv = DGV_Spect
-        If TabControl1.SelectedIndex = 2 Then ecv = DGV_h
+        If TabControl1.SelectedIndex = 0 Then grid = DGV_in
+        If TabControl1.SelectedIndex = 1 Then grid = DGV_Spect
+        If TabControl1.SelectedIndex = 2 Then grid = DGV_h
 
-        Dim dsxt As New dialSaveTxt(ecv)
+        Dim dsxt As New dialSaveTxt(grid)
         dsxt.ShowDialog()
 
         If dsxt.DialogResult = Windows.Forms.DialogResult.OK Then
-            DataProcess.DGVtoTXT(ecv, dsxt.Separator, dsxt.chkbColHead.Checked, dsxt.chkbRowHead.Checked) ' Пишем таблицу в текст
+            DataProcess.DGVtoTXT(grid, dsxt.Separator, dsxt.chkbColHead.Checked, dsxt.chkbRowHead.Checked) ' Пишем таблицу в текст
         End If
     End Sub
    

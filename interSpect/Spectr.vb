@@ -13,7 +13,7 @@ Module Spectr
     Public Function fourier(ByVal s() As Double) As Double(,)
         ' Returns one row per harmonic with columns: cosine part, sine part, amplitude, phase in
         ' degrees, and energy (amplitude squared).
-        Dim Int_4i, i, fn As Integer
+        Dim sample, i, fn As Integer
 
         Dim N = s.GetLength(0)
         ' N / 2 is a Double, and converting it to an array bound rounds half to even. N = 8 gives
@@ -24,12 +24,12 @@ Module Spectr
         For fn = 0 To N / 2 Step 1
             Dim SumR = 0.0
             Dim SumF = 0.0
-            For Int_4i = 0 To N - 1 Step 1
-                ' Sample Int_4i is placed at time Int_4i + 1, so phases are measured from one step
-                ' before the first sample. IFT and IFT_AB also start their time index at 1.
-                i = 1 + Int_4i
-                SumR += s(Int_4i) * Math.Cos(2 * Math.PI * fn * i / N)
-                SumF += s(Int_4i) * Math.Sin(2 * Math.PI * fn * i / N)
+            For sample = 0 To N - 1 Step 1
+                ' The sample at index sample is placed at time sample + 1, so phases are measured from
+                ' one step before the first sample. IFT and IFT_AB also start their time index at 1.
+                i = 1 + sample
+                SumR += s(sample) * Math.Cos(2 * Math.PI * fn * i / N)
+                SumF += s(sample) * Math.Sin(2 * Math.PI * fn * i / N)
             Next
 
             SpR(fn) = SumR / N
@@ -55,7 +55,7 @@ Module Spectr
     ''' of s.
     ''' </summary>
     Public Function fourier(ByVal s() As Double, Ngarm As Integer) As Double(,)
-        Dim Int_4i, i, fn As Integer
+        Dim sample, i, fn As Integer
 
         Dim N = s.GetLength(0)
         Dim SpR(Ngarm) As Double
@@ -64,10 +64,10 @@ Module Spectr
         For fn = 0 To Ngarm Step 1
             Dim SumR = 0.0
             Dim SumF = 0.0
-            For Int_4i = 0 To N - 1 Step 1
-                i = 1 + Int_4i
-                SumR += s(Int_4i) * Math.Cos(2 * Math.PI * fn * i / N)
-                SumF += s(Int_4i) * Math.Sin(2 * Math.PI * fn * i / N)
+            For sample = 0 To N - 1 Step 1
+                i = 1 + sample
+                SumR += s(sample) * Math.Cos(2 * Math.PI * fn * i / N)
+                SumF += s(sample) * Math.Sin(2 * Math.PI * fn * i / N)
             Next
 
             SpR(fn) = SumR / N
@@ -89,7 +89,7 @@ Module Spectr
     'Комплексная форма
     'Дискретное Преобразование Фурье
     Public Function fourierC(ByVal s() As Double) As Double(,)
-        Dim Int_4i, i, fn As Integer
+        Dim sample, i, fn As Integer
 
         Dim N = s.GetLength(0)
         Dim SpR(N / 2) As Double
@@ -101,9 +101,9 @@ Module Spectr
             ' Time runs upward from -N/2, so the samples are centred on zero. For N = 8 it goes
             ' -4..3. IFT_C starts its time index the same way.
             i = -N / 2
-            For Int_4i = 0 To N - 1 Step 1
-                SumR += s(Int_4i) * Math.Cos(2 * Math.PI * fn * i / N)
-                SumF += s(Int_4i) * Math.Sin(2 * Math.PI * fn * i / N)
+            For sample = 0 To N - 1 Step 1
+                SumR += s(sample) * Math.Cos(2 * Math.PI * fn * i / N)
+                SumF += s(sample) * Math.Sin(2 * Math.PI * fn * i / N)
 
                 i=i+1
             Next
@@ -130,7 +130,7 @@ Module Spectr
         ' Rn and in_n are the real and imaginary parts of one spectrum times the other,
         ' conjugated, per harmonic. The row count comes from Arr1, so Arr2 must yield at least as
         ' many rows.
-        Dim Int_4i, i As Integer
+        Dim harm, i As Integer
         Dim S_1(,) As Double
         Dim S_2(,) As Double
         S_1 = fourier(Arr1)
@@ -138,21 +138,21 @@ Module Spectr
 
         Dim Rn, in_n As Double
         Dim S_c(S_1.GetLength(0) - 1, 2) As Double
-        For Int_4i = 0 To S_1.GetLength(0) - 1 Step 1
-            Rn = S_1(Int_4i, 0) * S_2(Int_4i, 0) + S_1(Int_4i, 1) * S_2(Int_4i, 1)
-            in_n = S_1(Int_4i, 0) * S_2(Int_4i, 1) - S_2(Int_4i, 0) * S_1(Int_4i, 1)
+        For harm = 0 To S_1.GetLength(0) - 1 Step 1
+            Rn = S_1(harm, 0) * S_2(harm, 0) + S_1(harm, 1) * S_2(harm, 1)
+            in_n = S_1(harm, 0) * S_2(harm, 1) - S_2(harm, 0) * S_1(harm, 1)
 
             'Корелляционные круги 
-            S_c(Int_4i, 0) = Math.Sqrt(Rn ^ 2 + in_n ^ 2)
+            S_c(harm, 0) = Math.Sqrt(Rn ^ 2 + in_n ^ 2)
             ' This phase stays in radians, unlike column 3 of fourier, which is in degrees.
-            S_c(Int_4i, 1) = Math.Atan2(-in_n, Rn)
+            S_c(harm, 1) = Math.Atan2(-in_n, Rn)
             'Функция когерентности
-            S_c(Int_4i, 2) = S_c(Int_4i, 0) / Math.Sqrt(S_1(Int_4i, 4) * S_2(Int_4i, 4))
+            S_c(harm, 2) = S_c(harm, 0) / Math.Sqrt(S_1(harm, 4) * S_2(harm, 4))
         Next
         Return S_c
     End Function
     Public Function fourierCross(ByVal Arr1() As Double, ByVal Arr2() As Double, ByVal Ngarm As Integer) As Double(,)
-        Dim Int_4i, i As Integer
+        Dim harm, i As Integer
         Dim S_1(,) As Double
         Dim S_2(,) As Double
         S_1 = fourier(Arr1, Ngarm)
@@ -160,15 +160,15 @@ Module Spectr
 
         Dim Rn, in_n As Double
         Dim S_c(Ngarm, 2) As Double
-        For Int_4i = 0 To Ngarm Step 1
-            Rn = S_1(Int_4i, 0) * S_2(Int_4i, 0) + S_1(Int_4i, 1) * S_2(Int_4i, 1)
-            in_n = S_1(Int_4i, 0) * S_2(Int_4i, 1) - S_2(Int_4i, 0) * S_1(Int_4i, 1)
+        For harm = 0 To Ngarm Step 1
+            Rn = S_1(harm, 0) * S_2(harm, 0) + S_1(harm, 1) * S_2(harm, 1)
+            in_n = S_1(harm, 0) * S_2(harm, 1) - S_2(harm, 0) * S_1(harm, 1)
 
             'Корелляционные круги 
-            S_c(Int_4i, 0) = Math.Sqrt(Rn ^ 2 + in_n ^ 2)
-            S_c(Int_4i, 1) = Math.Atan2(-in_n, Rn)
+            S_c(harm, 0) = Math.Sqrt(Rn ^ 2 + in_n ^ 2)
+            S_c(harm, 1) = Math.Atan2(-in_n, Rn)
             'Функция когерентности
-            S_c(Int_4i, 2) = S_c(Int_4i, 0) / Math.Sqrt(S_1(Int_4i, 4) * S_2(Int_4i, 4))
+            S_c(harm, 2) = S_c(harm, 0) / Math.Sqrt(S_1(harm, 4) * S_2(harm, 4))
         Next
         Return S_c
     End Function
@@ -177,26 +177,26 @@ Module Spectr
     Public Function IFT(ByVal R() As Double, ByVal F() As Double) As Double()
         ' R holds amplitudes and F holds phases in degrees, as in columns 2 and 3 of fourier. R of
         ' length N_c + 1 gives 2 * N_c samples, so 5 harmonics give 8 samples.
-        Dim Int_i As Integer
-        Dim In_k As Integer
+        Dim t As Integer
+        Dim harm As Integer
         Dim n, k As Integer
 
         Dim N_c As Integer = R.GetLength(0) - 1
         k = N_c * 2
         Dim S_Id(k - 1) As Double
 
-        Int_i = 1
+        t = 1
         For n = 0 To k - 1 Step 1
             Dim Summ = 0.0
             ' Harmonics 0 and N_c are added outside this loop, without the factor 2.
-            For In_k = 1 To N_c - 1 Step 1
-                Summ += R(In_k) * Math.Cos(2 * Math.PI * In_k * (Int_i) / k + F(In_k) * Math.PI / 180)
+            For harm = 1 To N_c - 1 Step 1
+                Summ += R(harm) * Math.Cos(2 * Math.PI * harm * (t) / k + F(harm) * Math.PI / 180)
             Next
 
             ' Each sample is rounded to two decimals. The phases of harmonics 0 and N_c give their
             ' signs.
-            S_Id(n) = Math.Round(R(0) * Math.Cos(F(0) * Math.PI / 180) + 2 * Summ + R(N_c) * Math.Cos(2 * Math.PI * N_c * (Int_i) / k + F(N_c) * Math.PI / 180), 2)
-            Int_i = Int_i + 1
+            S_Id(n) = Math.Round(R(0) * Math.Cos(F(0) * Math.PI / 180) + 2 * Summ + R(N_c) * Math.Cos(2 * Math.PI * N_c * (t) / k + F(N_c) * Math.PI / 180), 2)
+            t = t + 1
         Next
         Return S_Id
     End Function
@@ -204,8 +204,8 @@ Module Spectr
     'Комплексная форма
     'Обратное дискретное Преобразование Фурье
     Public Function IFT_C(ByVal R() As Double, ByVal F() As Double) As Double()
-        Dim Int_i As Integer
-        Dim In_k As Integer
+        Dim t As Integer
+        Dim harm As Integer
         Dim n, k As Integer
 
         Dim N_c As Integer = R.GetLength(0) - 1
@@ -213,15 +213,15 @@ Module Spectr
         Dim S_Id(k - 1) As Double
 
         ' Starts at -k/2 to match the time axis of fourierC.
-        Int_i = -k / 2
+        t = -k / 2
         For n = 0 To k - 1 Step 1
             Dim Summ = 0.0
-            For In_k = 1 To N_c - 1 Step 1
-                Summ += R(In_k) * Math.Cos(2 * Math.PI * In_k * (Int_i) / k + F(In_k) * Math.PI / 180)
+            For harm = 1 To N_c - 1 Step 1
+                Summ += R(harm) * Math.Cos(2 * Math.PI * harm * (t) / k + F(harm) * Math.PI / 180)
             Next
 
-            S_Id(n) = Math.Round(R(0) * Math.Cos(F(0) * Math.PI / 180) + 2 * Summ + R(N_c) * Math.Cos(2 * Math.PI * N_c * (Int_i) / k + F(N_c) * Math.PI / 180), 2)
-            Int_i = Int_i + 1
+            S_Id(n) = Math.Round(R(0) * Math.Cos(F(0) * Math.PI / 180) + 2 * Summ + R(N_c) * Math.Cos(2 * Math.PI * N_c * (t) / k + F(N_c) * Math.PI / 180), 2)
+            t = t + 1
         Next
         Return S_Id
     End Function
@@ -230,24 +230,24 @@ Module Spectr
     ''' amplitude and phase, with no rounding.
     ''' </summary>
     Public Function IFT_AB(ByVal A() As Double, ByVal B() As Double) As Double()
-        Dim Int_i As Integer
-        Dim In_k As Integer
+        Dim t As Integer
+        Dim harm As Integer
         Dim n, k As Integer
 
         Dim N_c As Integer = A.GetLength(0) - 1
         k = N_c * 2
         Dim S_Id(k - 1) As Double
 
-        Int_i = 1
+        t = 1
         For n = 0 To k - 1 Step 1
             Dim SummA = 0.0, SummB = 0.0
-            For In_k = 1 To N_c - 1 Step 1
-                SummA += A(In_k) * Math.Cos(2 * Math.PI * In_k * Int_i / k)
-                SummB += B(In_k) * Math.Sin(2 * Math.PI * In_k * Int_i / k)
+            For harm = 1 To N_c - 1 Step 1
+                SummA += A(harm) * Math.Cos(2 * Math.PI * harm * t / k)
+                SummB += B(harm) * Math.Sin(2 * Math.PI * harm * t / k)
             Next
 
-            S_Id(n) = A(0) + 2 * (SummA + SummB) + A(N_c) * Math.Cos(2 * Math.PI * N_c * Int_i / k)
-            Int_i += 1
+            S_Id(n) = A(0) + 2 * (SummA + SummB) + A(N_c) * Math.Cos(2 * Math.PI * N_c * t / k)
+            t += 1
         Next
 
         Return S_Id
@@ -257,7 +257,7 @@ Module Spectr
     Public Function DFT_Comp(ByVal s() As Double) As Numerics.Complex()
         ' Exp(-jθ) = cos θ - j sin θ, so the real part equals column 0 of fourier and the
         ' imaginary part is the negative of its column 1.
-        Dim Int_4i, i, fN As Integer
+        Dim sample, i, fN As Integer
         Dim S_N, Snp, Iip, ieC As Numerics.Complex
 
         Dim N = s.GetLength(0)
@@ -268,11 +268,11 @@ Module Spectr
         For fN = 0 To N / 2 Step 1
             S_N = New Complex(0, 0)
             Snp = New Complex(0, 0)
-            For Int_4i = 0 To N - 1 Step 1
-                i = 1 + Int_4i
+            For sample = 0 To N - 1 Step 1
+                i = 1 + sample
 
                 S_N = ieC * i * fN / N
-                Iip = s(Int_4i)
+                Iip = s(sample)
 
                 Sp(fN) += Iip * Numerics.Complex.Exp(S_N)
             Next
@@ -286,7 +286,7 @@ Module Spectr
     ''' Same sums as DFT_Comp, returned as a two-column table of real and imaginary parts.
     ''' </summary>
     Public Function DFT_Comp2(ByVal s() As Double) As Double(,)
-        Dim Int_4i, i, fN As Integer
+        Dim sample, i, fN As Integer
         Dim S_N, Snp, Iip, ieC As Numerics.Complex
 
         Dim N = s.GetLength(0)
@@ -297,11 +297,11 @@ Module Spectr
         For fN = 0 To N / 2 Step 1
             S_N = New Complex(0, 0)
             Snp = New Complex(0, 0)
-            For Int_4i = 0 To N - 1 Step 1
-                i = 1 + Int_4i
+            For sample = 0 To N - 1 Step 1
+                i = 1 + sample
 
                 S_N = ieC * i * fN / N
-                Iip = s(Int_4i)
+                Iip = s(sample)
 
                 Sp(fN) += Iip * Numerics.Complex.Exp(S_N)
             Next
@@ -318,7 +318,7 @@ Module Spectr
     End Function
 
     Public Function DFT_Comp(ByVal s() As Numerics.Complex) As Numerics.Complex()
-        Dim Int_4i, i, fN As Integer
+        Dim sample, i, fN As Integer
         Dim S_N, Snp, Iip, ieC As Complex
 
         Dim N = s.GetLength(0)
@@ -328,11 +328,11 @@ Module Spectr
         For fN = 0 To N / 2 Step 1
             S_N = New Complex(0, 0)
             Snp = New Complex(0, 0)
-            For Int_4i = 0 To N - 1 Step 1
-                i = 1 + Int_4i
+            For sample = 0 To N - 1 Step 1
+                i = 1 + sample
 
                 S_N = ieC * i * fN / N
-                Iip = s(Int_4i)
+                Iip = s(sample)
                 Sp(fN) += Iip * Numerics.Complex.Exp(S_N)
             Next
 
@@ -346,7 +346,7 @@ Module Spectr
     ''' origin of DFT_Comp. Terms are summed as given, with no scaling.
     ''' </summary>
     Public Function IDFT_Comp(ByVal Sp() As Numerics.Complex) As Numerics.Complex()
-        Dim Int_4i, i, fN As Integer
+        Dim harm, i, fN As Integer
         Dim S_N, Snp, Iip, ieC As Complex
 
         Dim N_c As Integer = Sp.GetLength(0) - 1
@@ -356,9 +356,9 @@ Module Spectr
         ieC = New Complex(0, 2 * Math.PI)
         For fN = 0 To N - 1 Step 1
             S_N = New Complex(0, 0)
-            For Int_4i = 0 To N_c Step 1
-                S_N = ieC * Int_4i * (fN + 1) / N
-                SI(fN) += Sp(Int_4i) * Numerics.Complex.Exp(S_N)
+            For harm = 0 To N_c Step 1
+                S_N = ieC * harm * (fN + 1) / N
+                SI(fN) += Sp(harm) * Numerics.Complex.Exp(S_N)
             Next
         Next
 
