@@ -1337,7 +1337,7 @@ Module DataProcess
         Catch Ex As Exception
             ' Errors are shown to the user and reported only as False. The exception does not
             ' reach the caller.
-            MessageBox.Show(Ex.Message.ToString, "Ошибка", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Ex.Message, "Ошибка", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
     End Function

@@ -25,7 +25,7 @@ Public Class Main_Form
     ''' <summary>
     ''' The settings folder and the help files are resolved relative to the executable's folder.
     ''' </summary>
-    Private apppath As String = Application.StartupPath.ToString
+    Private apppath As String = Application.StartupPath
     Private CGr1 As GraphClass.diagram.GraphLineArr2        ' Объявляем класс GraphClass.diagram.GraphLineArr2 
     Private CGr2 As GraphClass.diagram.GraphLine            ' Объявляем класс GraphClass.diagram.GraphLine 
     Private CGr3 As GraphClass.diagram.GraphLineArr2
@@ -546,7 +546,7 @@ Public Class Main_Form
                 ResHY(0) = spA                                           ' Задаем значение Y
                 ResHX(1) = red1                                          ' Задаем значение Х
                 ResHY(1) = abc                                           ' Задаем значение Y
-                ar = Rf.Split(CChar(";"))                                ' Задаем массив в ярлыке
+                ar = Rf.Split(";"c)                                ' Задаем массив в ярлыке
                 GraphH()                                                 ' Запускаем метод прорисовки
                 DGV_h.Columns.Clear()                                    ' Очищаем таблицу
                 DataProcess.DGVWrite(ar, DGV_h, 0)                       ' Задаем значения в таблицу
@@ -585,7 +585,7 @@ Public Class Main_Form
                     ' The depth for a window is the fourth ';' field of the text OLSLine leaves in Rf,
                     ' with its first two characters dropped; CDbl parses the rest with the current
                     ' culture, so that field layout must stay in step with OLSLine.
-                    hx_(i) = CDbl(Rf.Split(CChar(";"))(3).Remove(0, 2))
+                    hx_(i) = CDbl(Rf.Split(";"c)(3).Remove(0, 2))
                     ' The X of the depth plot is the window's 0-based starting index.
                     lx_(i) = i
                 Next

@@ -85,7 +85,6 @@ Module MatrixCalc
     Public Function MatDet(Arr1(,) As Double) As Double
         Dim i, j As Integer
         Dim q, n As Integer
-        Dim dl As Integer
 
         n = Arr1.GetLength(0)
         q = Arr1.GetLength(1)
@@ -147,7 +146,7 @@ Module MatrixCalc
         ' Drops column l in the first pass and row k in the second. If k or l is at or past the
         ' last index, the last row or column is dropped instead.
         Dim i, j As Integer
-        Dim p, n, m As Integer
+        Dim n, m As Integer
         Dim ndex As Integer
 
                 n = Arr1.GetLength(0)
@@ -194,16 +193,10 @@ Module MatrixCalc
 
     'Обратная матрица
     Public Function MatrixRev(Arr1(,) As Double) As Double(,)
-        Dim temp(,) As Double
-        Dim temp1(,) As Double
-
-        temp = MatUni(Arr1)
         ' The inverse is the transposed cofactor matrix divided by the determinant. A zero
         ' determinant makes 1 / 0 infinite, so the result holds Infinity or NaN instead of raising
         ' an error.
-        temp1 = MatN(MatTransp(temp), 1 / MatDet(Arr1))
-
-        Return temp1
+        Return MatN(MatTransp(MatUni(Arr1)), 1 / MatDet(Arr1))
     End Function
 
 End Module

@@ -130,7 +130,7 @@ Module Spectr
         ' Rn and in_n are the real and imaginary parts of one spectrum times the other,
         ' conjugated, per harmonic. The row count comes from Arr1, so Arr2 must yield at least as
         ' many rows.
-        Dim harm, i As Integer
+        Dim harm As Integer
         Dim S_1(,) As Double
         Dim S_2(,) As Double
         S_1 = fourier(Arr1)
@@ -152,7 +152,7 @@ Module Spectr
         Return S_c
     End Function
     Public Function fourierCross(ByVal Arr1() As Double, ByVal Arr2() As Double, ByVal Ngarm As Integer) As Double(,)
-        Dim harm, i As Integer
+        Dim harm As Integer
         Dim S_1(,) As Double
         Dim S_2(,) As Double
         S_1 = fourier(Arr1, Ngarm)
@@ -258,7 +258,7 @@ Module Spectr
         ' Exp(-jθ) = cos θ - j sin θ, so the real part equals column 0 of fourier and the
         ' imaginary part is the negative of its column 1.
         Dim sample, i, fN As Integer
-        Dim S_N, Snp, Iip, ieC As Numerics.Complex
+        Dim S_N, Iip, ieC As Numerics.Complex
 
         Dim N = s.GetLength(0)
         ' Complex is a structure, so every element starts at zero before the sums.
@@ -267,7 +267,6 @@ Module Spectr
         ieC = New Complex(0, -2 * Math.PI)
         For fN = 0 To N / 2 Step 1
             S_N = New Complex(0, 0)
-            Snp = New Complex(0, 0)
             For sample = 0 To N - 1 Step 1
                 i = 1 + sample
 
@@ -287,7 +286,7 @@ Module Spectr
     ''' </summary>
     Public Function DFT_Comp2(ByVal s() As Double) As Double(,)
         Dim sample, i, fN As Integer
-        Dim S_N, Snp, Iip, ieC As Numerics.Complex
+        Dim S_N, Iip, ieC As Numerics.Complex
 
         Dim N = s.GetLength(0)
         Dim Sp(N / 2) As Numerics.Complex
@@ -296,7 +295,6 @@ Module Spectr
         ieC = New Complex(0, -2 * Math.PI)
         For fN = 0 To N / 2 Step 1
             S_N = New Complex(0, 0)
-            Snp = New Complex(0, 0)
             For sample = 0 To N - 1 Step 1
                 i = 1 + sample
 
@@ -319,7 +317,7 @@ Module Spectr
 
     Public Function DFT_Comp(ByVal s() As Numerics.Complex) As Numerics.Complex()
         Dim sample, i, fN As Integer
-        Dim S_N, Snp, Iip, ieC As Complex
+        Dim S_N, Iip, ieC As Complex
 
         Dim N = s.GetLength(0)
         Dim Sp(N / 2) As Numerics.Complex
@@ -327,7 +325,6 @@ Module Spectr
         ieC = New Complex(0, -2 * Math.PI)
         For fN = 0 To N / 2 Step 1
             S_N = New Complex(0, 0)
-            Snp = New Complex(0, 0)
             For sample = 0 To N - 1 Step 1
                 i = 1 + sample
 
@@ -346,8 +343,8 @@ Module Spectr
     ''' origin of DFT_Comp. Terms are summed as given, with no scaling.
     ''' </summary>
     Public Function IDFT_Comp(ByVal Sp() As Numerics.Complex) As Numerics.Complex()
-        Dim harm, i, fN As Integer
-        Dim S_N, Snp, Iip, ieC As Complex
+        Dim harm, fN As Integer
+        Dim S_N, ieC As Complex
 
         Dim N_c As Integer = Sp.GetLength(0) - 1
         Dim N = N_c * 2

@@ -66,7 +66,7 @@ Public Class dialOpenTxt
         End If
         If chkbTab.Checked Then
             ReDim Preserve separators(i)
-            separators(i) = Chr(9)
+            separators(i) = vbTab
             i = i + 1
         End If
 

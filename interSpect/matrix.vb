@@ -34,8 +34,7 @@ Public Class matrix
     ''' Sizes come from M1, so M2 must be at least that large in both dimensions.
     ''' </summary>
     Public Shared Operator +(ByVal M1 As matrix, ByVal M2 As matrix) As matrix
-        Dim Mn As New matrix(MatSumm(M1.SetM, M2.SetM))
-        Return Mn
+        Return New matrix(MatSumm(M1.SetM, M2.SetM))
     End Operator
 
     ''' <summary>
@@ -71,8 +70,7 @@ Public Class matrix
                 B(i, j) = Md1(i, j) + Md2(i, j)
             Next
         Next
-        Dim RB As New matrix(B)
-        Return RB
+        Return New matrix(B)
     End Function
     ''' <summary>
     ''' Сложение матриц
@@ -140,7 +138,7 @@ Public Class matrix
     ''' </summary>
     Public Function MatDet(ByVal Arr1(,) As Double) As Double
         Dim LR As Integer = Arr1.GetLength(0), LC As Integer = Arr1.GetLength(1)
-        Dim i As Integer, j As Integer, k As Integer
+        Dim i As Integer, j As Integer
         Dim x As Double, p As Double, w As Double
         Dim l As Integer
 
